@@ -1,6 +1,5 @@
 Imports System.IO
 Imports Microsoft.Win32
-Imports System.Threading
 Imports StartupRecognizer.Data
 Imports System.Drawing
 ''' <summary>

@@ -173,6 +173,55 @@ Partial Public Class UIControl
         lbNumF.Text = CInt(lbNumF.Text) + CInt(util.FileCount(items, True))
     End Sub
 
+    ''' <summary>
+    ''' Posted by ScanFiles for each junk file: the main list's counterpart of
+    ''' frmFolderCleaner.AddItems.
+    ''' </summary>
+    Public Sub AddItems(ByVal items As String, ByVal types As String)
+        Try
+            For i As Integer = 0 To frmSettings.lbIgnore.Items.Count - 1
+                If items.Contains(frmSettings.lbIgnore.Items(i)) Then Exit Sub
+            Next
+
+            cumulative_file_size = cumulative_file_size + util.GetSizeKB(items)
+            Dim totalSize As String = FormatNumber(cumulative_file_size, 2)
+            If totalSize > 1024 Then
+                txtSize.Text = FormatNumber(cumulative_file_size / 1024, 2) & "MB"
+            Else
+                txtSize.Text = totalSize & "KB"
+            End If
+
+            str(0) = items
+            str(1) = FormatNumber(util.GetSizeKB(items), 2) & "KB"
+            str(2) = types
+            itm = New ListViewItem(str)
+            lb.Items.Add(itm)
+            lbNumF.Text += 1
+        Catch ex As Exception
+            write_error(DateTime.Today & " " & TimeOfDay & ": " & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Posted by ScanFiles after each folder with the number of files seen so far. MainProgress
+    ''' shows that number against the previous scan's count.
+    ''' </summary>
+    Public Sub AddAll(ByVal nums As String)
+        lbEach.Text = nums
+        If MainProgress.Enabled Then
+            MainProgress.Value = Math.Min(100, CInt(nums * 100 / previous_file_count))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Appends a line to debug-errors.log beside the program while debug mode is on.
+    ''' </summary>
+    Public Sub write_error(ByVal message As String)
+        If debug_mode = True Then
+            IO.File.AppendAllText(aPath & "\debug-errors.log", message & Environment.NewLine)
+        End If
+    End Sub
+
     Private Sub UIControl_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         UIControl_Maximized()
     End Sub

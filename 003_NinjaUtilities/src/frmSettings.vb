@@ -1,0 +1,2 @@
+Public Class frmSettings
+End Class

@@ -1,0 +1,35 @@
+# Sourced by the start and test scripts: builds the parts once, then points the programs at this
+# machine's stand-ins for Windows (see README.md): the Mono registry, seeded on first use, a
+# CCleaner stand-in, Notepad on PATH and the content server behind http_proxy.
+here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
+state=${NINJA_STATE:-$here/.state}
+[ -f "$here/stubs/StandIn/bin/Debug/StandIn.exe" ] || dotnet build "$here/SystemNinja.slnx" -v q -nologo >&2 || exit 1
+export MONO_IOMAP=all MONO_REGISTRY_PATH=$state/registry PATH=$state/bin:$PATH
+
+# value KEYDIR NAME DATA: one string value in Mono's registry layout (lower-case key folders).
+value() {
+    mkdir -p "$1"
+    printf '<values>\n<value name="%s"\ntype="string">%s</value>\n</values>\n' "$2" "$3" > "$1/values.xml"
+}
+if [ ! -d "$state/registry" ]; then
+    mkdir -p "$state/bin" "$state/ccleaner"
+    cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/ccleaner/ccleaner.exe"
+    cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/bin/Notepad.Exe"
+    hklm=$state/registry/LocalMachine/software
+    # Windows paths: the code splits them at backslashes; MONO_IOMAP maps them back.
+    win=$(printf '%s' "$state/ccleaner" | tr / '\\')
+    value "$hklm/microsoft/windows/currentversion/app paths/ccleaner.exe" "" "$win\\ccleaner.exe"
+    value "$hklm/ccleaner" "" "$win"
+    for root in "$hklm" "$HOME/.mono/registry/CurrentUser/software"; do
+        mkdir -p "$root/microsoft/windows/currentversion/run" "$root/microsoft/windows/currentversion/runonce"
+    done
+fi
+
+# The content server runs while the calling script does.
+mkfifo "$state/port.$$"
+mono "$here/stubs/ContentServer/bin/Debug/ContentServer.exe" 0 "${CONTENT_ROOT:-$here/stubs/ContentServer/www}" > "$state/port.$$" &
+server=$!
+read -r port < "$state/port.$$"
+rm -f "$state/port.$$"
+trap 'kill $server 2>/dev/null' EXIT
+export http_proxy=http://127.0.0.1:$port
