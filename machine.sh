@@ -16,10 +16,9 @@ if [ ! -d "$state/registry" ]; then
     cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/ccleaner/ccleaner.exe"
     cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/bin/Notepad.Exe"
     hklm=$state/registry/LocalMachine/software
-    # Windows paths: the code splits them at backslashes; MONO_IOMAP maps them back.
-    win=$(printf '%s' "$state/ccleaner" | tr / '\\')
-    value "$hklm/microsoft/windows/currentversion/app paths/ccleaner.exe" "" "$win\\ccleaner.exe"
-    value "$hklm/ccleaner" "" "$win"
+    # The code takes CCleaner's folder up to the last backslash; MONO_IOMAP maps it to a slash.
+    value "$hklm/microsoft/windows/currentversion/app paths/ccleaner.exe" "" "$state/ccleaner\\ccleaner.exe"
+    value "$hklm/ccleaner" "" "$state/ccleaner"
     for root in "$hklm" "$HOME/.mono/registry/CurrentUser/software"; do
         mkdir -p "$root/microsoft/windows/currentversion/run" "$root/microsoft/windows/currentversion/runonce"
     done

@@ -10,4 +10,4 @@ if [ -z "$DISPLAY" ]; then
     export DISPLAY=:97
 fi
 . ./machine.sh
-mono "$runner" tests/bin/Debug/Tests.dll -parallel none "$@"
+mono "$runner" "$here/tests/bin/Debug/Tests.dll" -parallel none -noshadow "$@"

@@ -215,7 +215,7 @@ Public Class Form1
 
 
             Try
-                My.Computer.FileSystem.DeleteFile(winapp, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(winapp)
                 txtLast.Text = "The rules have not been downloaded yet."
                 MsgBox("The custom rules were successfully removed.")
                 DeleteCustomRulesToolStripMenuItem.Visible = False

@@ -206,7 +206,7 @@ Namespace DevComponents.DotNetBar
             Public Property ChunkColor2 As Color
             Public Property ChunkGradientAngle As Integer
             Public Property FocusCuesEnabled As Boolean
-            Public Property Style As eDotNetBarStyle
+            Public Shadows Property Style As eDotNetBarStyle
         End Class
     End Namespace
 End Namespace
