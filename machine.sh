@@ -5,6 +5,8 @@ here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 state=${NINJA_STATE:-$here/.state}
 [ -f "$here/stubs/StandIn/bin/Debug/StandIn.exe" ] || dotnet build "$here/SystemNinja.slnx" -v q -nologo >&2 || exit 1
 export MONO_IOMAP=all MONO_REGISTRY_PATH=$state/registry PATH=$state/bin:$PATH
+# The junk scan walks the system drive's root: a folder of this state's own.
+export SystemDrive=${SystemDrive:-$state/drive}
 
 # value KEYDIR NAME DATA: one string value in Mono's registry layout (lower-case key folders).
 value() {
@@ -12,13 +14,15 @@ value() {
     printf '<values>\n<value name="%s"\ntype="string">%s</value>\n</values>\n' "$2" "$3" > "$1/values.xml"
 }
 if [ ! -d "$state/registry" ]; then
-    mkdir -p "$state/bin" "$state/ccleaner"
+    mkdir -p "$state/bin" "$state/ccleaner" "$SystemDrive"
     cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/ccleaner/ccleaner.exe"
     cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/bin/Notepad.Exe"
     hklm=$state/registry/LocalMachine/software
     # The code takes CCleaner's folder up to the last backslash; MONO_IOMAP maps it to a slash.
     value "$hklm/microsoft/windows/currentversion/app paths/ccleaner.exe" "" "$state/ccleaner\\ccleaner.exe"
     value "$hklm/ccleaner" "" "$state/ccleaner"
+    # 64-bit Windows also keeps the Run entries of 32-bit programs under WOW6432Node.
+    mkdir -p "$hklm/wow6432node/microsoft/windows/currentversion/run"
     for root in "$hklm" "$HOME/.mono/registry/CurrentUser/software"; do
         mkdir -p "$root/microsoft/windows/currentversion/run" "$root/microsoft/windows/currentversion/runonce"
     done

@@ -10,6 +10,7 @@ Public Class CCEnhancerTests
     Private Const Rules As String = "[Example Cache *]" & vbCrLf & "FileKey1=%AppData%\Example|*.tmp" & vbCrLf
     Private ReadOnly config As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cc_config.ini")
     Private ReadOnly content As New Content()
+    Private ReadOnly opened As New List(Of Form)
 
     Public Sub New()
         SetArguments(Global.CCEnhancer_2._0.My.MyProject.Application)
@@ -23,12 +24,17 @@ Public Class CCEnhancerTests
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             form.Close()
         Next
+        opened.ForEach(Sub(form) form.Dispose())
         content.Dispose()
         File.Delete(config)
+        ' Tray icons left to the finalizer would reach for the display after it is gone.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     Private Function Open() As Form1
         Dim form As Form1 = Global.CCEnhancer_2._0.My.MyProject.Forms.Form1
+        opened.Add(form)
         form.Show()
         Return form
     End Function
@@ -187,8 +193,8 @@ Public Class CCEnhancerTests
         File.WriteAllText(portable & "/CCleaner64.exe", "")
         Dim empty As String = NewFolder()
         Using dialogs As New Dialogs(DialogResult.OK, DialogResult.No)
-            dialogs.Folders.Enqueue(empty)
-            dialogs.Folders.Enqueue(portable)
+            dialogs.Paths.Enqueue(empty)
+            dialogs.Paths.Enqueue(portable)
             Dim form As Form1 = Open()
 
             form.InstallForPortableCCleanerToolStripMenuItem.PerformClick()

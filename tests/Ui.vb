@@ -7,14 +7,14 @@ Imports Xunit
 
 ''' <summary>
 ''' Answers the modal windows a test's actions bring up, in order: message boxes (their text is
-''' kept in Seen), folder pickers (given the next folder of Folders) and the program's own
+''' kept in Seen), file and folder pickers (given the next path of Paths) and the program's own
 ''' dialogs (kept by name). OnDialog runs first, so a test can look at a window while a box is up.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Seen As New List(Of String)
-    Public ReadOnly Folders As New Queue(Of String)
+    Public ReadOnly Paths As New Queue(Of String)
     Public OnDialog As Action
     Private ReadOnly answers As Queue(Of DialogResult)
     Private WithEvents timer As New Timer With {.Interval = 50}
@@ -34,7 +34,11 @@ Public Class Dialogs
                 Seen.Add(CStr(text.GetValue(form)))
             ElseIf owner IsNot Nothing Then
                 Dim picker As Object = owner.GetValue(form)
-                picker.GetType().GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(picker, Folders.Dequeue())
+                If TypeOf picker Is FileDialog Then
+                    CType(picker, FileDialog).FileName = Paths.Dequeue()
+                Else
+                    picker.GetType().GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(picker, Paths.Dequeue())
+                End If
                 form.DialogResult = DialogResult.OK
                 Exit Sub
             Else
@@ -104,7 +108,9 @@ Public Module Ui
         Dim copy As String = Path.Combine(NewFolder(), name)
         File.Copy("/bin/sleep", copy)
         Process.Start("chmod", "+x " & copy).WaitForExit()
-        Return Process.Start(copy, "300")
+        Dim started As Process = Process.Start(copy, "300")
+        WaitFor(Function() Process.GetProcessesByName(name).Any(Function(p) p.Id = started.Id))
+        Return started
     End Function
 End Module
 

@@ -68,9 +68,9 @@ Module Functions
             ' only extensionless files.
             For Each tasks In My.Computer.FileSystem.GetFiles("C:\Windows\System32\Tasks", FileIO.SearchOption.SearchTopLevelOnly)
                 If System.IO.Path.GetExtension(tasks) = "" Then
-                    ' Tasks whose description comes back as exactly this text are left off the
-                    ' list. The .job files above are always listed, whatever their description.
-                    If recog.GetDetails(tasks) = "未知项目。" Then
+                    ' Tasks that StartupRecognizer does not know are left off the list. The .job
+                    ' files above are always listed, whatever their description.
+                    If recog.GetDetails(tasks) = "Unknown Item." Then
 
                     Else
                         ' "C:\Windows\System32\Tasks\" is 26 characters. For example,

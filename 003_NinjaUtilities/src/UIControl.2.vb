@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar
 Partial Public Class UIControl
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub btnAnalyse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnalyse.Click
+    Private Sub btnAnalyse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnalyse.Click, RefreshLink.Click
 
         Me.Cursor = Cursors.WaitCursor
         lbNumF.Text = 0
@@ -79,10 +79,10 @@ Partial Public Class UIControl
         btnSelectAll.Enabled = True
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.Click
+    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.Click, mnuDelete.Click
         Me.Cursor = Cursors.WaitCursor
 
-        For Each lvw As ListViewItem In lb.Items
+        For Each lvw As ListViewItem In lb.Items.Cast(Of ListViewItem).ToList()
             ' Subitem 0 is the path and subitem 2 the category. This matches the column order
             ' Path, Size, Type built in UIControl_Maximized, so changing that order changes what
             ' is deleted.
@@ -259,6 +259,88 @@ Partial Public Class UIControl
                 lb.Columns.Add("类型", 200, HorizontalAlignment.Left)
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Scans the system drive's root, and Chrome's old version folders while boxMisc is checked.
+    ''' Runs on the worker thread, so it reads only controls of Me.
+    ''' </summary>
+    Private Sub AnalysisWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
+        ScanFiles(Environment.GetEnvironmentVariable("SystemDrive") & "\", "*.*")
+        If boxMisc.Checked Then
+            GetOldChromeVersions()
+        End If
+    End Sub
+
+    Private Sub AnalysisWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles AnalysisWorker.RunWorkerCompleted
+        SearchComplete(True)
+        btnStop.Visible = False
+        btnClear.Enabled = lb.Items.Count <> 0
+        RefreshLink.Enabled = True
+        lbStat.Text = "扫描完成"
+        ' The next scan measures its progress against this count.
+        frmSettings.txtPreviousCount.Text = total_found_files
+        If frmSettings.boxNotify.Checked = True Then
+            If lb.Items.Count = 0 Then
+                notify.ShowBalloonTip(5, "扫描已经完成。", "System Ninja 已完成你的计算机扫描。我们未找到任何垃圾文件。", ToolTipIcon.Info)
+            Else
+                notify.ShowBalloonTip(5, "扫描已经完成。", "System Ninja 已完成你的计算机扫描。总共" & lb.Items.Count & " 垃圾文件被找到。", ToolTipIcon.Info)
+            End If
+        End If
+    End Sub
+
+    Private Sub btnStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStop.Click
+        ' The scan stops the next time ScanFiles polls the flag.
+        AnalysisWorker.CancelAsync()
+        btnStop.Enabled = False
+    End Sub
+
+    Private Sub btnSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelectAll.Click
+        For Each item As ListViewItem In lb.Items
+            item.Selected = True
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sorts either list by the clicked column, as frmFolderCleaner does: "> " marks an ascending
+    ''' column, "< " a descending one, and a second click on the same column turns the order.
+    ''' </summary>
+    Private Sub List_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lb.ColumnClick, lbStartup.ColumnClick
+        Dim list As ListView = sender
+        Dim new_sorting_column As ColumnHeader = list.Columns(e.Column)
+        Dim sort_order As System.Windows.Forms.SortOrder = System.Windows.Forms.SortOrder.Ascending
+        If m_SortingColumn IsNot Nothing Then
+            If new_sorting_column.Equals(m_SortingColumn) AndAlso m_SortingColumn.Text.StartsWith("> ") Then
+                sort_order = System.Windows.Forms.SortOrder.Descending
+            End If
+            m_SortingColumn.Text = m_SortingColumn.Text.Substring(2)
+        End If
+        m_SortingColumn = new_sorting_column
+        m_SortingColumn.Text = If(sort_order = System.Windows.Forms.SortOrder.Ascending, "> ", "< ") & m_SortingColumn.Text
+        list.ListViewItemSorter = New Functions.clsListviewSorter(e.Column, sort_order)
+        list.Sort()
+    End Sub
+
+    ''' <summary>
+    ''' Adds the selected paths to the ignore list, saves that list to ignore.ini (read by
+    ''' UIControl_Load) and drops their rows.
+    ''' </summary>
+    Private Sub mnuIgnore_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIgnore.Click
+        For Each item As ListViewItem In lb.SelectedItems.Cast(Of ListViewItem).ToList()
+            frmSettings.lbIgnore.Items.Add(item.Text)
+            item.Remove()
+        Next
+        IO.File.WriteAllLines(aPath & "\ignore.ini", frmSettings.lbIgnore.Items.Cast(Of String))
+    End Sub
+
+    Private Sub mnuAnalyze_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAnalyze.Click
+        ' frmAnalyze analyses the file in txtPath when it loads.
+        frmAnalyze.txtPath.Text = lb.SelectedItems(0).Text
+        frmAnalyze.Show()
+    End Sub
+
+    Private Sub OpenContainingFolderToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenContainingFolderToolStripMenuItem.Click
+        Process.Start(IO.Path.GetDirectoryName(lb.SelectedItems(0).Text))
     End Sub
 
 End Class

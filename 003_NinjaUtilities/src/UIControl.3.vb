@@ -173,7 +173,7 @@ Partial Public Class UIControl
     ''' <summary>
     ''' Lists the running processes. Items are Process objects, shown by ProcessName.
     ''' </summary>
-    Sub return_processes()
+    Sub return_processes() Handles btnRefresh.Click
         lbProcess.Items.Clear()
         Dim thisProc As Process
         Try
@@ -187,11 +187,11 @@ Partial Public Class UIControl
         End Try
     End Sub
 
-    Private Sub strtRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles strtRemove.Click
+    Private Sub strtRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles strtRemove.Click, RemoveItemToolStripMenuItem.Click
 
         Me.Cursor = Cursors.WaitCursor
 
-        For Each lvi As ListViewItem In lbStartup.Items
+        For Each lvi As ListViewItem In lbStartup.Items.Cast(Of ListViewItem).ToList()
             ' Column 1 holds the entry type. Column 0 holds the name used as the registry value or
             ' task file name.
             Dim whatType As String = lvi.SubItems.Item(1).Text
@@ -235,7 +235,7 @@ Partial Public Class UIControl
 
     End Sub
 
-    Private Sub PictureBox2_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBox2.Click
+    Private Sub PictureBox2_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBox2.Click, PictureBox3.Click, VisitWebsiteToolStripMenuItem.Click, SubmitDefinitionToolStripMenuItem.Click
         Process.Start("http://fenvefen.net")
     End Sub
 
@@ -349,6 +349,77 @@ Partial Public Class UIControl
         ' Reports the running total after each folder, including after a caught exception. A
         ' cancelled exit skips this report.
         lbEach.BeginInvoke(New AddFile(AddressOf AddAll), total_found_files)
+    End Sub
+
+    Private Sub btnEndProcess_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEndProcess.Click
+        For Each proc As Process In lbProcess.CheckedItems
+            Try
+                proc.Kill()
+            Catch ex As Exception
+                write_error(DateTime.Today & " " & TimeOfDay & ": " & ex.Message)
+            End Try
+        Next
+        return_processes()
+    End Sub
+
+    Private Sub btnMalicious_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMalicious.Click
+        EndMalicious()
+    End Sub
+
+    Private Sub SaveLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveLogToolStripMenuItem.Click
+        frmStartupLog.Show()
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A dialog, so the settings stay on the default instance for UIControl_Closing to save.
+    ''' </summary>
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SettingsToolStripMenuItem.Click
+        frmSettings.ShowDialog()
+        check_debug_mode()
+    End Sub
+
+    Private Sub mnuCheckForUpdate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCheckForUpdate.Click
+        frmUpdate.Show()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AboutToolStripMenuItem.Click
+        MessageBoxEx.Show(My.Application.Info.ProductName & " " & My.Application.Info.Version.ToString())
+    End Sub
+
+    Private Sub btnCCEnhancer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCCEnhancer.Click
+        frmCCE.Show()
+    End Sub
+
+    Private Sub btnFileAnalyzr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFileAnalyzr.Click
+        frmAnalyze.Show()
+    End Sub
+
+    Private Sub btnFolderClean_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFolderClean.Click
+        frmFolderCleaner.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Dragging the top bar moves the window, keeping the cursor's offset from its corner.
+    ''' </summary>
+    Private Sub Panel5_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseDown
+        doDrag = True
+        x = Cursor.Position.X - Me.Left
+        y = Cursor.Position.Y - Me.Top
+    End Sub
+
+    Private Sub Panel5_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseMove
+        If doDrag Then
+            Me.Top = Cursor.Position.Y - y
+            Me.Left = Cursor.Position.X - x
+        End If
+    End Sub
+
+    Private Sub Panel5_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseUp
+        doDrag = False
     End Sub
 
 End Class

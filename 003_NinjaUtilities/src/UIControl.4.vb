@@ -72,7 +72,7 @@ Partial Public Class UIControl
         End If
     End Sub
 
-    Private Sub btnStartupRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartupRefresh.Click
+    Private Sub btnStartupRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartupRefresh.Click, RefreshListToolStripMenuItem.Click
         startup_items_scan()
         'Set the cursor
         Me.Cursor = Cursors.Default

@@ -370,7 +370,7 @@ Partial Public Class frmFolderCleaner
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         Me.Cursor = Cursors.WaitCursor
         ' The type text decides whether a row is deleted as a folder or as a file.
-        For Each itm As ListViewItem In lb.Items
+        For Each itm As ListViewItem In lb.Items.Cast(Of ListViewItem).ToList()
             Dim fname As String = itm.SubItems(0).Text
             Dim type As String = itm.SubItems(2).Text
             If itm.Selected = True Then
