@@ -16,7 +16,12 @@ value() {
 if [ ! -d "$state/registry" ]; then
     mkdir -p "$state/bin" "$state/ccleaner" "$SystemDrive"
     cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/ccleaner/ccleaner.exe"
-    cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/bin/Notepad.Exe"
+    # Mono hands a managed program found on PATH to itself by its bare name, which it can't
+    # open, so Notepad on PATH is a script that starts the stand-in by its full path.
+    mkdir -p "$state/programs"
+    cp "$here/stubs/StandIn/bin/Debug/StandIn.exe" "$state/programs/Notepad.Exe"
+    printf '#!/bin/sh\nexec mono "%s" "$@"\n' "$state/programs/Notepad.Exe" > "$state/bin/Notepad.Exe"
+    chmod +x "$state/bin/Notepad.Exe"
     hklm=$state/registry/LocalMachine/software
     # The code takes CCleaner's folder up to the last backslash; MONO_IOMAP maps it to a slash.
     value "$hklm/microsoft/windows/currentversion/app paths/ccleaner.exe" "" "$state/ccleaner\\ccleaner.exe"

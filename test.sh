@@ -8,6 +8,7 @@ export NINJA_STATE=$(mktemp -d) HOME=$(mktemp -d)
 if [ -z "$DISPLAY" ]; then
     Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
     export DISPLAY=:97
+    for i in $(seq 50); do [ -e /tmp/.X11-unix/X97 ] && break; sleep 0.1; done
 fi
 . ./machine.sh
-mono "$runner" "$here/tests/bin/Debug/Tests.dll" -parallel none -noshadow "$@"
+mono "$runner" "$here/tests/bin/Debug/Tests.exe" -parallel none -noshadow "$@"

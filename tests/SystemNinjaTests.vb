@@ -5,14 +5,17 @@ Imports Xunit
 Imports Ninja_Utilities
 Imports Ninja_Utilities.My
 
-''' <summary>The System Ninja main window (UIControl), reached as the program reaches it.</summary>
-Public Class SystemNinjaTests
+''' <summary>
+''' Opens System Ninja's main window (UIControl) as the program does, with a system drive, settings
+''' files and windows of each test's own.
+''' </summary>
+Public MustInherit Class NinjaTest
     Implements IDisposable
 
-    Private ReadOnly here As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
-    Private ReadOnly drive As String = NewFolder()
+    Protected ReadOnly here As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
+    Protected ReadOnly drive As String = NewFolder()
     ' The scan starts at SystemDrive & "\", which Mono keeps in the paths it lists.
-    Private ReadOnly root As String = drive & "\/"
+    Protected ReadOnly root As String = drive & "\/"
     Private ReadOnly opened As New List(Of Form)
 
     Public Sub New()
@@ -20,7 +23,7 @@ Public Class SystemNinjaTests
         Clean()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             form.Close()
         Next
@@ -38,28 +41,48 @@ Public Class SystemNinjaTests
         Next
     End Sub
 
-    Private Function Open() As UIControl
+    Protected Function Open() As UIControl
         Dim form As UIControl = MyProject.Forms.UIControl
         opened.AddRange({form, MyProject.Forms.frmSettings})
         form.Show()
         Return form
     End Function
 
+    Protected Shared Sub ShowTab(ByVal form As UIControl, ByVal tab As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabControl1.SelectedTabIndex = form.SuperTabControl1.Tabs.IndexOf(tab)
+    End Sub
+
+    ''' <summary>The main window with its Tools tab picked.</summary>
+    Protected Function OpenTools() As UIControl
+        Dim form As UIControl = Open()
+        ShowTab(form, form.toolsTab)
+        Return form
+    End Function
+
+    Protected Shared Function Rows(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.Text & "|" & item.SubItems(2).Text).ToArray()
+    End Function
+
+    Protected Shared Sub ClickColumn(ByVal list As ListView, ByVal column As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(column)})
+    End Sub
+
+    Protected Sub Junk(ByVal folder As String, ParamArray files As String())
+        For Each file As String In files
+            Directory.CreateDirectory(Path.GetDirectoryName(folder & "/" & file))
+            IO.File.WriteAllText(folder & "/" & file, "junk")
+        Next
+    End Sub
+End Class
+
+''' <summary>The System Ninja main window's jobs.</summary>
+Public Class SystemNinjaTests
+    Inherits NinjaTest
+
     Private Shared Sub Scan(ByVal form As UIControl, ByVal start As ToolStripItem)
         form.lbStat.Text = ""
         start.PerformClick()
         WaitFor(Function() form.lbStat.Text = "扫描完成")
-    End Sub
-
-    Private Shared Function Rows(ByVal list As ListView) As String()
-        Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.Text & "|" & item.SubItems(2).Text).ToArray()
-    End Function
-
-    Private Sub Junk(ParamArray files As String())
-        For Each file As String In files
-            Directory.CreateDirectory(Path.GetDirectoryName(drive & "/" & file))
-            IO.File.WriteAllText(drive & "/" & file, "junk")
-        Next
     End Sub
 
     <Fact>
@@ -90,7 +113,7 @@ Public Class SystemNinjaTests
     Public Sub ScanListsTheJunkOfTheSystemDriveAgainstThePreviousCount()
         File.WriteAllLines(here & "config.ini", {"PreviousCount:12"})
         File.WriteAllLines(here & "ignore.ini", {"/mine/"})
-        Junk("a.tmp", "deep/Thumbs.db", "deep/er/core.dmp", "deep/crude.nfo", "mine/b.tmp", "notes.txt")
+        Junk(drive, "a.tmp", "deep/Thumbs.db", "deep/er/core.dmp", "deep/crude.nfo", "mine/b.tmp", "notes.txt")
         Dim form As UIControl = Open()
         form.boxMisc.Checked = False
 
@@ -148,7 +171,7 @@ Public Class SystemNinjaTests
 
     <Fact>
     Public Sub DeleteRemovesTheSelectedFilesAndFolders()
-        Junk("a.tmp", "b.tmp", "old/c.dmp")
+        Junk(drive, "a.tmp", "b.tmp", "old/c.dmp")
         Dim form As UIControl = Open()
         Scan(form, form.RefreshLink)
         form.lb.Items.Add(New ListViewItem({drive & "/old\", "1KB", "旧的 Chrome 目录"}))
@@ -170,7 +193,7 @@ Public Class SystemNinjaTests
 
     <Fact>
     Public Sub ListMenuIgnoresAndAnalyzesTheSelectedFile()
-        Junk("a.tmp", "b.tmp")
+        Junk(drive, "a.tmp", "b.tmp")
         Dim form As UIControl = Open()
         Scan(form, form.RefreshLink)
 
@@ -187,22 +210,21 @@ Public Class SystemNinjaTests
 
     <Fact>
     Public Sub ColumnClicksSortBothListsAndMarkTheColumn()
-        Junk("b.tmp", "a.tmp", "c.dmp")
+        Junk(drive, "b.tmp", "a.tmp", "c.dmp")
         Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Zeta", "z.exe")
         Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Alpha", "a.exe")
         Dim form As UIControl = Open()
         Scan(form, form.RefreshLink)
-        Dim click As MethodInfo = GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
 
-        click.Invoke(form.lb, {New ColumnClickEventArgs(0)})
+        ClickColumn(form.lb, 0)
         Assert.Equal("> 路径", form.lb.Columns(0).Text)
         Assert.Equal({root & "a.tmp", root & "b.tmp", root & "c.dmp"}, form.lb.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-        click.Invoke(form.lb, {New ColumnClickEventArgs(0)})
+        ClickColumn(form.lb, 0)
         Assert.Equal("< 路径", form.lb.Columns(0).Text)
         Assert.Equal(root & "c.dmp", form.lb.Items(0).Text)
 
         form.btnStartupRefresh.PerformClick()
-        click.Invoke(form.lbStartup, {New ColumnClickEventArgs(0)})
+        ClickColumn(form.lbStartup, 0)
         Assert.Equal("路径", form.lb.Columns(0).Text)
         Assert.Equal("> 项目。", form.lbStartup.Columns(0).Text)
         Dim names As String() = form.lbStartup.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
@@ -217,7 +239,7 @@ Public Class SystemNinjaTests
         Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunOnce", "Setup2", "s.exe")
         Dim form As UIControl = Open()
 
-        form.SuperTabControl1.SelectedTabIndex = form.SuperTabControl1.Tabs.IndexOf(form.strtTab)
+        ShowTab(form, form.strtTab)
         Assert.Contains("uTorrent|注册表运行|Popular Bittorrent Client, can be safely deleted to increase performance and reduce internet usage.", StartupRows(form))
         Assert.Contains("Setup2|注册表仅运行一次|Unknown Item.", StartupRows(form))
 
@@ -256,7 +278,7 @@ Public Class SystemNinjaTests
         Dim malicious As Process = StartProcessNamed("seekmo")
         Dim form As UIControl = Open()
 
-        form.SuperTabControl1.SelectedTabIndex = form.SuperTabControl1.Tabs.IndexOf(form.procTab)
+        ShowTab(form, form.procTab)
         Dim index As Integer = form.lbProcess.Items.Cast(Of Process).ToList().FindIndex(Function(p) p.Id = victim.Id)
         form.lbProcess.SetItemChecked(index, True)
         form.btnEndProcess.PerformClick()
@@ -274,7 +296,7 @@ Public Class SystemNinjaTests
         InstallCCleaner()
         Dim form As UIControl = Open()
 
-        form.SuperTabControl1.SelectedTabIndex = form.SuperTabControl1.Tabs.IndexOf(form.toolsTab)
+        ShowTab(form, form.toolsTab)
         Assert.True(form.PanelCCleaner.Visible)
         form.btnCCEnhancer.PerformClick()
         form.btnFileAnalyzr.PerformClick()

@@ -28,18 +28,20 @@ Public Class Dialogs
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not (form.Modal AndAlso form.Visible) Then Continue For
             If OnDialog IsNot Nothing Then OnDialog()
-            Dim text As FieldInfo = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Dim owner As FieldInfo = form.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim text As FieldInfo = Field(form.GetType(), "msgbox_text")
+            Dim owner As FieldInfo = Field(form.GetType(), "owner")
             If text IsNot Nothing Then
                 Seen.Add(CStr(text.GetValue(form)))
             ElseIf owner IsNot Nothing Then
                 Dim picker As Object = owner.GetValue(form)
                 If TypeOf picker Is FileDialog Then
-                    CType(picker, FileDialog).FileName = Paths.Dequeue()
+                    ' Typed into the name box and confirmed, as a user does.
+                    CType(Field(GetType(FileDialog), "fileNameComboBox").GetValue(picker), ComboBox).Text = Paths.Dequeue()
+                    CType(Field(GetType(FileDialog), "openSaveButton").GetValue(picker), Button).PerformClick()
                 Else
-                    picker.GetType().GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(picker, Paths.Dequeue())
+                    Field(picker.GetType(), "selectedPath").SetValue(picker, Paths.Dequeue())
+                    form.DialogResult = DialogResult.OK
                 End If
-                form.DialogResult = DialogResult.OK
                 Exit Sub
             Else
                 Seen.Add(form.Name)
@@ -48,6 +50,10 @@ Public Class Dialogs
             Exit Sub
         Next
     End Sub
+
+    Private Shared Function Field(ByVal type As Type, ByVal name As String) As FieldInfo
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Dispose()
@@ -71,6 +77,11 @@ Public Module Ui
     Public Sub SetArguments(ByVal app As ApplicationServices.ConsoleApplicationBase, ParamArray args As String())
         GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance) _
             .SetValue(app, New ReadOnlyCollection(Of String)(args))
+    End Sub
+
+    ''' <summary>A click on a control that has no PerformClick, such as a picture.</summary>
+    Public Sub ClickOn(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     ''' <summary>A new empty folder.</summary>
@@ -122,6 +133,7 @@ Public Class Content
     Implements IDisposable
 
     Public ReadOnly Root As String = NewFolder()
+    Public ReadOnly Port As Integer
     Private ReadOnly server As Process
     Private ReadOnly previous As IWebProxy = WebRequest.DefaultWebProxy
 
@@ -129,7 +141,8 @@ Public Class Content
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ContentServer.exe") & """ 0 """ & Root & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         server = Process.Start(start)
-        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CInt(server.StandardOutput.ReadLine()))
+        Port = CInt(server.StandardOutput.ReadLine())
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Port)
     End Sub
 
     Public Sub Serve(ByVal url As String, ByVal body As String)

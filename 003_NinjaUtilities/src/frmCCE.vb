@@ -215,7 +215,7 @@ Public Class frmCCE
     End Sub
 
     Private Sub DeleteCustomRulesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteCustomRulesToolStripMenuItem.Click
-        Dim link As String = path & "\WinApp2.ini"
+        Dim link As String = path & "\winapp2.ini"
         If My.Computer.FileSystem.FileExists(link) Then
             Try
                 My.Computer.FileSystem.DeleteFile(link)

@@ -87,6 +87,7 @@ Public Class frmUpdate
                 txtFileName.Enabled = False
                 btnDownload.Enabled = False
                 btnCancel.Enabled = True
+                btnCancel.Visible = True
                 BackgroundWorker1.RunWorkerAsync()
             Else
                 MessageBoxEx.Show("Please insert valid URL for download", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -43,8 +43,12 @@ Module ContentServer
             If body Is Nothing Then body = Encoding.ASCII.GetBytes("Not found")
             Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf &
                                                          "Content-Type: application/octet-stream" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
-            stream.Write(head, 0, head.Length)
-            If Not requestLine.StartsWith("HEAD ") Then stream.Write(body, 0, body.Length)
+            Try
+                stream.Write(head, 0, head.Length)
+                If Not requestLine.StartsWith("HEAD ") Then stream.Write(body, 0, body.Length)
+            Catch ex As IOException
+                ' The client stopped reading (a cancelled download).
+            End Try
         End Using
     End Sub
 End Module
