@@ -183,7 +183,8 @@ Partial Public Class UIControl
                 If items.Contains(frmSettings.lbIgnore.Items(i)) Then Exit Sub
             Next
 
-            cumulative_file_size = cumulative_file_size + util.GetSizeKB(items)
+            Dim file_size As Double = util.GetSizeKB(items)
+            cumulative_file_size = cumulative_file_size + file_size
             Dim totalSize As String = FormatNumber(cumulative_file_size, 2)
             If totalSize > 1024 Then
                 txtSize.Text = FormatNumber(cumulative_file_size / 1024, 2) & "MB"
@@ -192,7 +193,7 @@ Partial Public Class UIControl
             End If
 
             str(0) = items
-            str(1) = FormatNumber(util.GetSizeKB(items), 2) & "KB"
+            str(1) = FormatNumber(file_size, 2) & "KB"
             str(2) = types
             itm = New ListViewItem(str)
             lb.Items.Add(itm)
