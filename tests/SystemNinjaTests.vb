@@ -257,7 +257,12 @@ Public Class SystemNinjaTests
         form.btnStartupRefresh.PerformClick()
         Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "CCEnhancer", Nothing))
         Assert.DoesNotContain(StartupRows(form), Function(row) row.StartsWith("CCEnhancer|"))
-        Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue("Setup2")
+
+        form.lbStartup.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Setup2").Selected = True
+        form.strtRemove.PerformClick()
+        form.btnStartupRefresh.PerformClick()
+        Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunOnce", "Setup2", Nothing))
+        Assert.DoesNotContain(StartupRows(form), Function(row) row.StartsWith("Setup2|"))
     End Sub
 
     Private Shared Function StartupRows(ByVal form As UIControl) As String()

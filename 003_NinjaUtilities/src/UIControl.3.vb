@@ -198,7 +198,7 @@ Partial Public Class UIControl
             Dim desc As String = lvi.SubItems.Item(0).Text
             If lvi.Selected() = True Then
 
-                If whatType.StartsWith("注册表") Then
+                If whatType.StartsWith("注册表运行") Then
                     ' With On Error Resume Next, a missing key or value, or no write access to
                     ' LocalMachine, does not stop the other hive from being tried.
                     On Error Resume Next
