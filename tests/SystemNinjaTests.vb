@@ -154,6 +154,13 @@ Public Class SystemNinjaTests
     <Fact>
     Public Sub ScanAsksToCloseARunningBrowserAndStopCancels()
         Dim browser As Process = StartProcessNamed("chrome")
+        Dim chrome As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/Google/Chrome/Application"
+        Directory.CreateDirectory(chrome & "/9.0.1.2")
+        Directory.CreateDirectory(chrome & "/10.0.1.2")
+        ' Folders enough that the scan is still walking them when Stop is clicked.
+        For i As Integer = 1 To 2000
+            Directory.CreateDirectory(drive & "/" & i)
+        Next
         Try
             Using dialogs As New Dialogs()
                 Dim form As UIControl = Open()
@@ -163,9 +170,11 @@ Public Class SystemNinjaTests
                 Assert.False(form.btnStop.Enabled)
                 WaitFor(Function() form.lbStat.Text = "扫描完成")
                 Assert.Equal({"frmBrowserRunning", "frmBrowserRunning"}, dialogs.Seen)
+                Assert.Empty(form.lb.Items)
             End Using
         Finally
             browser.Kill()
+            Directory.Delete(chrome, True)
         End Try
     End Sub
 

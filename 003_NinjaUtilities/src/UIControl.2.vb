@@ -262,12 +262,13 @@ Partial Public Class UIControl
     End Sub
 
     ''' <summary>
-    ''' Scans the system drive's root, and Chrome's old version folders while boxMisc is checked.
+    ''' Scans the system drive's root, and Chrome's old version folders while boxMisc is checked
+    ''' and the scan was not stopped.
     ''' Runs on the worker thread, so it reads only controls of Me.
     ''' </summary>
     Private Sub AnalysisWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
         ScanFiles(Environment.GetEnvironmentVariable("SystemDrive") & "\", "*.*")
-        If boxMisc.Checked Then
+        If boxMisc.Checked AndAlso Not AnalysisWorker.CancellationPending Then
             GetOldChromeVersions()
         End If
     End Sub
