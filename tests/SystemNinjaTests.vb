@@ -96,6 +96,10 @@ Public Class SystemNinjaTests
 
         Assert.Equal(3, form.lb.Columns.Count)
         Assert.Equal(3, form.lbStartup.Columns.Count)
+        ' The designer hides the Immunize tab; the others keep a button each, in their order.
+        Dim buttons As ToolStripItemCollection = form.SuperTabControl1.Controls.OfType(Of ToolStrip).Single().Items
+        Assert.Equal({True, True, True, False, True}, buttons.Cast(Of ToolStripItem).Select(Function(b) b.Available))
+        Assert.Equal("Immunize", buttons(form.SuperTabControl1.Tabs.IndexOf(form.SuperTabItem1)).Text)
         Assert.False(form.boxTemp.Checked)
         Assert.True(form.boxFolderConfig.Checked)
         Assert.True(form.boxThumbs.Checked)

@@ -177,7 +177,7 @@ Namespace DevComponents.DotNetBar
             For Each item As SuperTabItem In Tabs
                 Dim tab As SuperTabItem = item
                 If tab.AttachedControl IsNot Nothing Then tab.AttachedControl.Dock = DockStyle.None
-                Dim button As New ToolStripButton(tab.Text)
+                Dim button As New ToolStripButton(tab.Text) With {.Visible = tab.Visible}
                 AddHandler button.Click, Sub() SelectedTabIndex = Tabs.IndexOf(tab)
                 strip.Items.Add(button)
             Next
