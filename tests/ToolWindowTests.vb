@@ -178,6 +178,14 @@ Public Class ToolWindowTests
         Assert.True(running.WaitForExit(5000))
         Assert.Equal("[brightfield]", IO.File.ReadAllText(cc & "/winapp2.ini"))
         WaitFor(Function() Launched(cc).Contains("ccleaner.exe"))
+
+        ' A second download in the same run.
+        content.Serve("http://content.brightfield.example/files/winapp2.ini", "[again]")
+        Using dialogs As New Dialogs(DialogResult.No)
+            ClickOn(CCEnhancer().btnDownload)
+            WaitFor(Function() dialogs.Seen.Count = 1)
+        End Using
+        Assert.Equal("[again]", IO.File.ReadAllText(cc & "/winapp2.ini"))
     End Sub
 
     <Fact>

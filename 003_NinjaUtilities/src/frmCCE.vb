@@ -126,6 +126,7 @@ Public Class frmCCE
                 Exit Sub
             End Try
         End Try
+        frp.Close()
 
         whereToSave = path & "\winapp2.ini"
         txtFileName.Enabled = False
@@ -280,6 +281,7 @@ Public Class frmCCE
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
+            frp.Close()
             whereToSave = path & "\winapp2.ini"
             txtFileName.Enabled = False
             btnDownload.Enabled = False
