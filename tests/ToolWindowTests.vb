@@ -232,8 +232,14 @@ Public Class ToolWindowTests
             dialogs.Paths.Enqueue(portable)
             window.InstallForPortableCCleanerToolStripMenuItem.PerformClick()
             WaitFor(Function() dialogs.Seen.Count = 6)
+            Assert.Equal("[portable]", IO.File.ReadAllText(portable & "/winapp2.ini"))
+
+            content.Serve("http://content.brightfield.example/files/winapp2.ini", "[again]")
+            dialogs.Paths.Enqueue(portable)
+            window.InstallForPortableCCleanerToolStripMenuItem.PerformClick()
+            WaitFor(Function() dialogs.Seen.Count = 7)
         End Using
-        Assert.Equal("[portable]", IO.File.ReadAllText(portable & "/winapp2.ini"))
+        Assert.Equal("[again]", IO.File.ReadAllText(portable & "/winapp2.ini"))
     End Sub
 
     <Fact>
