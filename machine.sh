@@ -33,6 +33,10 @@ if [ ! -d "$state/registry" ]; then
     done
 fi
 
+# Mono trusts the content server's certificate (https to content.example), once per HOME.
+pem=$here/stubs/ContentServer/cert.pem
+[ -f "$HOME/.config/.mono/new-certs/Trust/$(openssl x509 -hash -noout -in "$pem").0" ] || cert-sync --quiet --user "$pem"
+
 # The content server runs while the calling script does.
 mkfifo "$state/port.$$"
 mono "$here/stubs/ContentServer/bin/Debug/ContentServer.exe" 0 "${CONTENT_ROOT:-$here/stubs/ContentServer/www}" > "$state/port.$$" &

@@ -341,7 +341,11 @@ Public Class ToolWindowTests
             WaitFor(Function() download.lbStatus.Text.StartsWith("下载失败"))
             Assert.False(IO.File.Exists(here & "OldChromeRemover.exe"))
 
-            IO.File.Copy(here & "StandIn.exe", here & "OldChromeRemover.exe")
+            Directory.CreateDirectory(content.Root & "/content.example/files")
+            IO.File.Copy(here & "StandIn.exe", content.Root & "/content.example/files/OldChromeRemover.exe")
+            form.ButtonX1.PerformClick()
+            WaitFor(Function() download.lbStatus.Text.StartsWith("下载完成"))
+            Assert.Equal(IO.File.ReadAllBytes(here & "StandIn.exe"), IO.File.ReadAllBytes(here & "OldChromeRemover.exe"))
             form.ButtonX1.PerformClick()
             WaitFor(Function() Launched(here).Contains("OldChromeRemover.exe"))
         Finally
