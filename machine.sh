@@ -33,7 +33,7 @@ if [ ! -d "$state/registry" ]; then
     done
 fi
 
-# Mono trusts the content server's certificate (https to content.example), once per HOME.
+# Mono trusts the content server's certificate (https to the download hosts), once per HOME.
 pem=$here/stubs/ContentServer/cert.pem
 [ -f "$HOME/.config/.mono/new-certs/Trust/$(openssl x509 -hash -noout -in "$pem").0" ] || cert-sync --quiet --user "$pem"
 

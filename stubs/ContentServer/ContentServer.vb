@@ -3,8 +3,8 @@
 ' content.example), which can't be reached here. It listens on 127.0.0.1 as the HTTP proxy that
 ' http_proxy names and serves the files of a folder laid out as <folder>/<host>/<path>, or 404.
 ' An https address comes as CONNECT host:443: the tunnel is granted and spoken in TLS with the
-' self-signed certificate for content.example beside this program (cert.pfx; machine.sh makes
-' Mono trust cert.pem), and the request inside it is served by the CONNECT host.
+' self-signed certificate for these hosts beside this program (cert.pfx; machine.sh makes Mono
+' trust cert.pem), and the request inside it is served by the CONNECT host.
 ' Usage: ContentServer.exe <port, 0 for any free one> <folder>; it prints the port it took.
 Imports System.IO
 Imports System.Net
@@ -67,8 +67,9 @@ Module ContentServer
         Try
             stream.Write(head, 0, head.Length)
             If Not requestLine.StartsWith("HEAD ") Then stream.Write(body, 0, body.Length)
-        Catch ex As IOException
-            ' The client stopped reading (a cancelled download).
+        Catch ex As Exception
+            ' The client stopped reading (a cancelled download); over TLS the IOException comes
+            ' wrapped in an AggregateException.
         End Try
     End Sub
 End Module
