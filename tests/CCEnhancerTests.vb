@@ -75,6 +75,7 @@ Public Class CCEnhancerTests
 
             Assert.StartsWith("CCleaner is not installed", dialogs.Seen.Single())
             Assert.False(form.btnDownload.Enabled)
+            Assert.Equal("The rules have not been downloaded yet.", form.txtLast.Text)
         End Using
     End Sub
 
@@ -121,6 +122,13 @@ Public Class CCEnhancerTests
 
             Assert.Equal({"Could not make a connection to the Makersite server or the Upload Central server. Please see our online help for assistance."}, dialogs.Seen)
             Assert.True(form.btnDownload.Enabled)
+
+            ' The server answers the check but not the download: no offer to run CCleaner.
+            content.Serve("http://content.makersite.example/files/confirm.txt", "OK")
+            File.Delete(content.Root & "/content.makersite.example/files/winapp2.ini")
+            form.btnDownload.PerformClick()
+            WaitFor(Function() form.IsDisposed)
+            Assert.Equal("Download has been cancelled.", dialogs.Seen.Last())
         End Using
         Assert.False(File.Exists(cc & "/winapp2.ini"))
     End Sub

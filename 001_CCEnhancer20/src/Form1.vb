@@ -37,7 +37,7 @@ Public Class Form1
             End If
 
         Else
-            Dim resp As DialogResult = MessageBox.Show("Would you like to run CCleaner now?", "Update completed", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            Dim resp As DialogResult = If(cancelled, DialogResult.No, MessageBox.Show("Would you like to run CCleaner now?", "Update completed", MessageBoxButtons.YesNo, MessageBoxIcon.Question))
             If resp = DialogResult.Yes Then
                 Process.Start(exePath)
                 Close()
@@ -77,7 +77,7 @@ Public Class Form1
     Public Sub ChangeTexts(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
         Label3.Text = "File Size: " & Math.Round((length / 1024), 2) & " KB"
         Label5.Text = "Downloading: " & txtFileName.Text
-        Label4.Text = "Downloaded " & Math.Round((position / 1024), 2) & " KB of " & Math.Round((length / 1024), 2) & "KB (" & ProgressBar1.Value & "%)"
+        Label4.Text = "Downloaded " & Math.Round((position / 1024), 2) & " KB of " & Math.Round((length / 1024), 2) & "KB (" & percent & "%)"
 
         If speed = -1 Then
             Label2.Text = "Speed: calculating..."
@@ -150,7 +150,7 @@ Public Class Form1
                 End If
             End If
 
-            exePath = CCleaner.ToString()
+            exePath = If(CCleaner, "").ToString()
             dir = Functions.FolderFromFileName(exePath)
 
 
@@ -176,12 +176,12 @@ Public Class Form1
                     Me.Opacity = 0
                     Me.WindowState = FormWindowState.Minimized
                     Me.Visible = False
-                    txtFileName.Text = "http://content.makersite.example/files/winapp2.ini"
+                    txtFileName.Text = "https://content.makersite.example/files/winapp2.ini"
                     whereToSave = winapp
                     txtFileName.Enabled = False
                     Label6.Text = "Save to: " & winapp
                     btnDownload.Enabled = False
-                    BackgroundWorker1.RunWorkerAsync()
+                    BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
 
             End Select
 
@@ -230,25 +230,26 @@ Public Class Form1
         Cursor = Cursors.WaitCursor
 
         Try
-            theRequest = DirectCast(WebRequest.Create("http://content.makersite.example/files/confirm.txt"), HttpWebRequest)
+            theRequest = DirectCast(WebRequest.Create("https://content.makersite.example/files/confirm.txt"), HttpWebRequest)
             theResponse = DirectCast(theRequest.GetResponse, HttpWebResponse)
-            txtFileName.Text = "http://content.makersite.example/files/winapp2.ini"
+            txtFileName.Text = "https://content.makersite.example/files/winapp2.ini"
 
         Catch ex As Exception
 
             Try
-                theRequest = DirectCast(WebRequest.Create("http://www.uploadcentral.com/makersite/winapp2.ini"), HttpWebRequest)
+                theRequest = DirectCast(WebRequest.Create("https://www.uploadcentral.com/makersite/winapp2.ini"), HttpWebRequest)
                 theResponse = DirectCast(theRequest.GetResponse, HttpWebResponse)
-                txtFileName.Text = "http://www.uploadcentral.com/makersite/winapp2.ini"
+                txtFileName.Text = "https://www.uploadcentral.com/makersite/winapp2.ini"
 
             Catch exc As Exception
                 MsgBox("Could not make a connection to the Makersite server or the Upload Central server. Please see our online help for assistance.")
+                Cursor = Cursors.Default
                 Exit Sub
             End Try
 
 
         End Try
-
+        theResponse.Close()
 
         If Functions.ProcessRunning("ccleaner") = True Then
             For Each A1P As Process In Process.GetProcessesByName("ccleaner")
@@ -273,7 +274,7 @@ Public Class Form1
         txtFileName.Enabled = False
         Label6.Text = "Save to: " & winapp
         btnDownload.Enabled = False
-        BackgroundWorker1.RunWorkerAsync()
+        BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
 
     End Sub
 
@@ -282,7 +283,7 @@ Public Class Form1
         Dim response As HttpWebResponse
 
         Try
-            request = WebRequest.Create(txtFileName.Text)
+            request = WebRequest.Create(CStr(e.Argument))
             response = request.GetResponse
 
         Catch ex As Exception
@@ -322,7 +323,7 @@ Public Class Form1
             ThisTime = response.GetResponseStream.Read(buffer, 0, 4096)
 
             fposition += ThisTime
-            percent = CShort((fposition * 100 / flength))
+            If flength > 0 Then percent = CShort((fposition * 100L / flength))
             Invoke(ChangeTextsInvoker, New Object() {flength, fposition, percent, speed})
 
 
@@ -375,8 +376,9 @@ Public Class Form1
                         Exit Sub
                     End If
                 End If
+                exePath = MySelectedPath & If(My.Computer.FileSystem.FileExists(MySelectedPath & "\CCleaner.exe"), "\CCleaner.exe", "\CCleaner64.exe")
 
-                For Each A1P As Process In Process.GetProcessesByName("ccleaner")
+                For Each A1P As Process In Process.GetProcessesByName("ccleaner").Concat(Process.GetProcessesByName("ccleaner64"))
                     Try
                         A1P.Kill()
                     Catch ex As Exception
@@ -388,27 +390,29 @@ Public Class Form1
                 Dim response As HttpWebResponse
 
                 Try
-                    request = DirectCast(WebRequest.Create("http://content.makersite.example/files/confirm.txt"), HttpWebRequest)
+                    request = DirectCast(WebRequest.Create("https://content.makersite.example/files/confirm.txt"), HttpWebRequest)
                     response = DirectCast(request.GetResponse, HttpWebResponse)
-                    txtFileName.Text = "http://content.makersite.example/files/winapp2.ini"
+                    txtFileName.Text = "https://content.makersite.example/files/winapp2.ini"
 
                 Catch ex As Exception
                     Try
-                        request = DirectCast(WebRequest.Create("http://www.uploadcentral.com/makersite/winapp2.ini"), HttpWebRequest)
+                        request = DirectCast(WebRequest.Create("https://www.uploadcentral.com/makersite/winapp2.ini"), HttpWebRequest)
                         response = DirectCast(request.GetResponse, HttpWebResponse)
-                        txtFileName.Text = "http://www.uploadcentral.com/makersite/winapp2.ini"
+                        txtFileName.Text = "https://www.uploadcentral.com/makersite/winapp2.ini"
 
                     Catch exc As Exception
                         MsgBox("Could not make a connection to the Makersite server or the Upload Central server. Please see our online help for assistance.")
+                        Cursor = Cursors.Default
                         Exit Sub
                     End Try
 
                 End Try
+                response.Close()
 
                 whereToSave = MySelectedPath & "\winapp2.ini"
                 txtFileName.Enabled = False
                 btnDownload.Enabled = False
-                BackgroundWorker1.RunWorkerAsync()
+                BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
 
             Else
 
