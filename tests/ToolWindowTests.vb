@@ -179,26 +179,28 @@ Public Class ToolWindowTests
         Assert.Equal("[brightfield]", IO.File.ReadAllText(cc & "/winapp2.ini"))
         WaitFor(Function() Launched(cc).Contains("ccleaner.exe"))
 
-        ' A second download in the same run.
-        content.Serve("http://content.brightfield.example/files/winapp2.ini", "[again]")
+        ' A second download in the same run, over https, of rules sent with a length of zero.
+        content.Serve("http://content.brightfield.example/files/winapp2.ini", "")
         Using dialogs As New Dialogs(DialogResult.No)
-            ClickOn(CCEnhancer().btnDownload)
+            Dim again As frmCCE = CCEnhancer()
+            ClickOn(again.btnDownload)
             WaitFor(Function() dialogs.Seen.Count = 1)
+            Assert.Equal("https://content.brightfield.example/files/winapp2.ini", again.txtFileName.Text)
         End Using
-        Assert.Equal("[again]", IO.File.ReadAllText(cc & "/winapp2.ini"))
+        Assert.Equal("", IO.File.ReadAllText(cc & "/winapp2.ini"))
     End Sub
 
     <Fact>
     Public Sub CCEnhancerWindowCancelRemovesThePartDownloaded()
         Dim cc As String = InstallCCleaner()
         content.Serve("http://www.uploadcentral.com/brightfield/winapp2.ini", New String("x"c, 16 * 1024 * 1024))
-        Using dialogs As New Dialogs(DialogResult.OK, DialogResult.No)
+        Using dialogs As New Dialogs()
             Dim window As frmCCE = CCEnhancer()
             ClickOn(window.btnDownload)
             WaitFor(Function() window.ProgressBar1.Value > 0)
             window.btnCancel.PerformClick()
-            WaitFor(Function() dialogs.Seen.Count = 2)
-            Assert.Equal({"Download aborted", "Would you like to run CCleaner now?"}, dialogs.Seen)
+            WaitFor(Function() dialogs.Seen.Count = 1)
+            Assert.Equal({"Download aborted"}, dialogs.Seen)
             Assert.Equal("Custom Rules Not Present.", window.txtLast.Text)
         End Using
         Assert.False(IO.File.Exists(cc & "/winapp2.ini"))
@@ -252,7 +254,7 @@ Public Class ToolWindowTests
             WaitFor(Function() dialogs.Seen.Count = 1)
             Assert.Equal("There is a new version of System Ninja available!", dialogs.Seen(0))
             Assert.Equal("New Version Of System Ninja.", update.lbName.Text)
-            Assert.Equal("http://files.example/content/files/ninja-setup.exe", update.txtFileName.Text)
+            Assert.Equal("https://files.example/content/files/ninja-setup.exe", update.txtFileName.Text)
 
             update.btnDownload.PerformClick()
             WaitFor(Function() update.ProgressBar1.Value > 0)
@@ -264,6 +266,9 @@ Public Class ToolWindowTests
             update.txtFileName.Text = "ftp://files.example/ninja-setup.exe"
             update.btnDownload.PerformClick()
             Assert.Equal("Please insert valid URL for download", dialogs.Seen(2))
+            update.txtFileName.Text = "http://files.example/content/files/ninja-setup.exe"
+            update.btnDownload.PerformClick()
+            Assert.Equal("Please insert valid URL for download", dialogs.Seen(3))
         End Using
     End Sub
 

@@ -62,7 +62,7 @@ Public Class frmCCE
         End If
         ProgressBar1.Value = 0
 
-        Dim dialog As DialogResult = MessageBox.Show("Would you like to run CCleaner now?", "Update completed", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+        Dim dialog As DialogResult = If(cancelled, DialogResult.No, MessageBox.Show("Would you like to run CCleaner now?", "Update completed", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1))
         If dialog = DialogResult.Yes Then
             Process.Start(path & "\ccleaner.exe")
             Me.Close()
@@ -82,7 +82,7 @@ Public Class frmCCE
     Public Sub ChangeTexts(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
         Label3.Text = "File Size: " & Math.Round(length / 1024, 2) & " KB"
         Label5.Text = "Downloading: " & txtFileName.Text
-        Label4.Text = "Downloaded " & Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & ProgressBar1.Value & "%)"
+        Label4.Text = "Downloaded " & Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & percent & "%)"
         If speed = -1 Then
             Label2.Text = "Speed: calculating..."
         Else
@@ -113,14 +113,14 @@ Public Class frmCCE
         Dim level As HttpWebRequest
         Dim frp As HttpWebResponse
         Try
-            level = WebRequest.Create("http://content.brightfield.example/files/winapp2.ini")
+            level = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
             frp = level.GetResponse()
-            txtFileName.Text = "http://content.brightfield.example/files/winapp2.ini"
+            txtFileName.Text = "https://content.brightfield.example/files/winapp2.ini"
         Catch ex As Exception
             Try
-                level = WebRequest.Create("http://www.uploadcentral.com/brightfield/winapp2.ini")
+                level = WebRequest.Create("https://www.uploadcentral.com/brightfield/winapp2.ini")
                 frp = level.GetResponse()
-                txtFileName.Text = "http://www.uploadcentral.com/brightfield/winapp2.ini"
+                txtFileName.Text = "https://www.uploadcentral.com/brightfield/winapp2.ini"
             Catch ex1 As Exception
                 MsgBox("Could not make a connection to the Brightfield Labs server or the Upload Central server. Please see our online help for assistance.")
                 Exit Sub
@@ -133,14 +133,14 @@ Public Class frmCCE
         btnDownload.Enabled = False
         btnCancel.Enabled = True
         btnCancel.Visible = True
-        BackgroundWorker1.RunWorkerAsync()
+        BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim request As HttpWebRequest
         Dim response As HttpWebResponse
         Try
-            request = WebRequest.Create(txtFileName.Text)
+            request = WebRequest.Create(CStr(e.Argument))
             response = request.GetResponse()
         Catch ex As Exception
             MessageBox.Show("An error occurred while downloading file. Possibe causes:" & vbCrLf & "1) File doesn't exist" & vbCrLf & "2) Your firewall/antivirus may be blocking CCEnhancer" & vbCrLf & "3) Remote server error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -178,7 +178,7 @@ Public Class frmCCE
             readedBytes = response.GetResponseStream().Read(buffer, 0, 4096)
 
             fullBytesDownloaded = fullBytesDownloaded + readedBytes
-            Dim percentage As Short = CShort((fullBytesDownloaded * 100) / fileSize)
+            Dim percentage As Short = If(fileSize > 0, CShort((fullBytesDownloaded * 100L) / fileSize), 0)
             Me.Invoke(d, New Object() {fileSize, fullBytesDownloaded, percentage, bytesPerSecond})
 
             If readedBytes = 0 Then
@@ -270,11 +270,11 @@ Public Class frmCCE
             Next
 
 
-            txtFileName.Text = "http://content.brightfield.example/files/winapp2.ini"
+            txtFileName.Text = "https://content.brightfield.example/files/winapp2.ini"
             Dim level As HttpWebRequest
             Dim frp As HttpWebResponse
             Try
-                level = WebRequest.Create("http://content.brightfield.example/files/winapp2.ini")
+                level = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
                 frp = level.GetResponse()
             Catch ex As Exception
                 MsgBox("Could not make a connection to the Brightfield Labs server.")
@@ -287,7 +287,8 @@ Public Class frmCCE
             btnDownload.Enabled = False
             btnCancel.Enabled = True
             btnCancel.Visible = True
-            BackgroundWorker1.RunWorkerAsync()
+            Me.Cursor = Cursors.Default
+            BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
 
         Else
             Me.Cursor = Cursors.Default

@@ -64,7 +64,7 @@ Public Class frmUpdate
         'file size label
         Label3.Text = "File Size: " & Math.Round(length / 1024, 2) & " KB"
         Label5.Text = "Downloading: " & txtFileName.Text
-        Label4.Text = "Downloaded " & Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & ProgressBar1.Value & "%)"
+        Label4.Text = "Downloaded " & Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & percent & "%)"
         If speed = -1 Then
             Label2.Text = "Speed: calculating..."
         Else
@@ -78,7 +78,7 @@ Public Class frmUpdate
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
         lbName.Visible = False
         If boxMalRunD.Checked = False Then
-            If txtFileName.Text <> "" AndAlso txtFileName.Text.StartsWith("http://") Then
+            If txtFileName.Text <> "" AndAlso txtFileName.Text.StartsWith("https://") Then
                 'set the path to the users temp folder
                 whereToSave = My.Computer.FileSystem.SpecialDirectories.Temp & "\ninja-setup.exe"
 
@@ -88,7 +88,7 @@ Public Class frmUpdate
                 btnDownload.Enabled = False
                 btnCancel.Enabled = True
                 btnCancel.Visible = True
-                BackgroundWorker1.RunWorkerAsync()
+                BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
             Else
                 MessageBoxEx.Show("Please insert valid URL for download", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
@@ -110,7 +110,7 @@ Public Class frmUpdate
             btnDownload.Enabled = False
             btnCancel.Enabled = True
             btnCancel.Visible = True
-            BackgroundWorker1.RunWorkerAsync()
+            BackgroundWorker1.RunWorkerAsync(txtFileName.Text)
         End If
     End Sub
 
@@ -129,7 +129,7 @@ Public Class frmUpdate
         Dim request As HttpWebRequest
         Dim response As HttpWebResponse
         Try
-            request = WebRequest.Create(txtFileName.Text)
+            request = WebRequest.Create(CStr(e.Argument))
             response = request.GetResponse()
         Catch ex As Exception
             MessageBoxEx.Show("An error occurred while downloading file. Possibe causes:" & vbNewLine & "1) File doesn't exist" & vbNewLine & "2) Remote server error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -171,7 +171,7 @@ Public Class frmUpdate
             'add the number of bytes received so far (used for % display)
             readSoFar += readings
             'calculate the percentage
-            percentage = (readSoFar * 100) / fileSize
+            If fileSize > 0 Then percentage = (readSoFar * 100L) / fileSize
             'change the texts and % (no cross threading!) display
             Me.Invoke(textChanger, fileSize, readSoFar, percentage, Speed)
             'if readings = 0, it means we have reached the end of the
@@ -220,10 +220,11 @@ Public Class frmUpdate
     Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad.Click
 
         If boxMalRunD.Checked = False Then
-            txtFileName.Text = "http://files.example/content/files/ninja-setup.exe"
+            txtFileName.Text = "https://files.example/content/files/ninja-setup.exe"
             Try
-                theRequest = CType(WebRequest.Create("http://content.files.example/updates/systemninja/version9.html"), HttpWebRequest)
+                theRequest = CType(WebRequest.Create("https://content.files.example/updates/systemninja/version9.html"), HttpWebRequest)
                 theResponse = CType(theRequest.GetResponse(), HttpWebResponse)
+                theResponse.Close()
                 MessageBoxEx.Show("There is a new version of System Ninja available!")
                 Me.WindowState = FormWindowState.Normal
             Catch ex As Exception
@@ -234,11 +235,12 @@ Public Class frmUpdate
             lbName.Text = "New Version Of System Ninja."
 
         ElseIf boxMalRunD.Checked = True Then
-            txtFileName.Text = "http://files.example/content/files/MalRunDestroyer.exe"
+            txtFileName.Text = "https://files.example/content/files/MalRunDestroyer.exe"
 
             Try
-                theRequest = CType(WebRequest.Create("http://files.example/content/files/MalRunDestroyer.exe"), HttpWebRequest)
+                theRequest = CType(WebRequest.Create("https://files.example/content/files/MalRunDestroyer.exe"), HttpWebRequest)
                 theResponse = CType(theRequest.GetResponse(), HttpWebResponse)
+                theResponse.Close()
                 Me.WindowState = FormWindowState.Normal
             Catch ex As Exception
                 MessageBoxEx.Show("Could not make a connection to the Contoso server.")
