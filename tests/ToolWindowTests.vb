@@ -75,6 +75,18 @@ Public Class ToolWindowTests
         End Using
         Assert.Empty(Directory.GetFileSystemEntries(folder))
         Assert.False(cleaner.btnClear.Enabled)
+
+        ' A folder listed as empty that got a file since is kept, file and row.
+        Directory.CreateDirectory(folder & "/later")
+        Scan(cleaner)
+        File.WriteAllText(folder & "/later/new.txt", "")
+        Using dialogs As New Dialogs()
+            cleaner.btnSelectAll.PerformClick()
+            cleaner.btnClear.PerformClick()
+            Assert.Empty(dialogs.Seen)
+        End Using
+        Assert.True(File.Exists(folder & "/later/new.txt"))
+        Assert.Single(cleaner.lb.Items)
     End Sub
 
     <Fact>
@@ -85,12 +97,19 @@ Public Class ToolWindowTests
             Assert.Equal({"你必须选择一个有效的路径扫描垃圾文件。"}, dialogs.Seen)
         End Using
 
+        For i As Integer = 1 To 200
+            Directory.CreateDirectory(drive & "/" & i)
+        Next
+        Using New Dialogs(DialogResult.OK)
+            cleaner.boxFolders.Checked = True
+        End Using
         cleaner.txtFolder.Text = drive
         cleaner.btnAnalyse.PerformClick()
         cleaner.btnStop.PerformClick()
         Assert.True(cleaner.AnalysisWorker.CancellationPending)
         WaitFor(Function() cleaner.lbStat.Text = "扫描完成")
         Assert.False(cleaner.btnStop.Visible)
+        Assert.Empty(cleaner.lb.Items)
     End Sub
 
     <Fact>

@@ -115,8 +115,8 @@ Partial Public Class UIControl
                         Try
                             My.Computer.FileSystem.DeleteDirectory(item_path, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         Catch ex As Exception
-                            ' A failed delete is logged with the date and time. The item is still
-                            ' removed from the list below.
+                            ' A failed delete is logged with the date and time. The item stays
+                            ' listed.
                             write_error(Date.Today & " " & TimeOfDay & ": " & ex.Message)
                         End Try
                     End If
@@ -130,11 +130,11 @@ Partial Public Class UIControl
                     End If
                 End If
 
-                lvw.Remove()
+                If Not (IO.File.Exists(item_path) OrElse IO.Directory.Exists(item_path)) Then lvw.Remove()
             End If
         Next
-        ' The message appears only when nothing remains. If unselected items are left in the list,
-        ' no confirmation is shown and btnClear stays enabled.
+        ' The message appears only when nothing remains. If unselected or undeleted items are left in
+        ' the list, no confirmation is shown and btnClear stays enabled.
         If lb.Items.Count = 0 Then
             MessageBoxEx.Show("所有文件删除成功！")
             btnClear.Enabled = False

@@ -200,6 +200,21 @@ Partial Public Class frmFolderCleaner
 
 
     End Sub
+    ''' <summary>Every folder under parent, depth first, passing over those that deny listing.</summary>
+    Private Iterator Function AllFolders(ByVal parent As String) As IEnumerable(Of String)
+        Dim children As String() = {}
+        Try
+            children = Directory.GetDirectories(parent)
+        Catch ex As UnauthorizedAccessException
+        End Try
+        For Each child As String In children
+            Yield child
+            For Each grandchild As String In AllFolders(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+
     Private Sub worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
         Dim folder As String
 
@@ -213,14 +228,13 @@ Partial Public Class frmFolderCleaner
         End If
 
 
-        ' This pass runs after ScanFiles even when a cancel has ended that scan. Only ScanFiles
-        ' polls the cancel flag.
+        ' This pass stops at a cancel, also one that has ended ScanFiles.
         If boxFolders.Checked = True Then
             Try
-                ' The whole tree is listed before the loop starts. A folder is empty only with no
-                ' files and no subfolders, so a folder holding only empty folders needs another
-                ' run, as the warning in boxFolders_CheckedChanged says.
-                For Each folder In My.Computer.FileSystem.GetDirectories(txtFolder.Text, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories)
+                ' A folder is empty only with no files and no subfolders, so a folder holding only
+                ' empty folders needs another run, as the warning in boxFolders_CheckedChanged says.
+                For Each folder In AllFolders(txtFolder.Text)
+                    If AnalysisWorker.CancellationPending Then Exit For
                     countAll += 1
 
                     If util.FileCount(folder, False) = 0 AndAlso util.FolderCount(folder, False) = 0 Then
@@ -255,9 +269,6 @@ Partial Public Class frmFolderCleaner
                 UIControl.notify.ShowBalloonTip(5, "扫描已经完成。", "System Ninja 已完成你的计算机扫描。我们未找到任何垃圾文件。", ToolTipIcon.Info)
             End If
         Else
-            If frmSettings.boxNotify.Checked = True Then
-                UIControl.notify.ShowBalloonTip(5, "扫描已经完成。", "System Ninja 已完成你的计算机扫描。总共" & lb.Items.Count & " 垃圾文件被找到。", ToolTipIcon.Info)
-            End If
             If frmSettings.boxNotify.Checked = True Then
                 UIControl.notify.ShowBalloonTip(5, "扫描已经完成。", "System Ninja 已完成你的计算机扫描。总共" & lb.Items.Count & " 垃圾文件被找到。", ToolTipIcon.Info)
             End If
@@ -379,9 +390,8 @@ Partial Public Class frmFolderCleaner
 
                         If My.Computer.FileSystem.DirectoryExists(fname) = True Then
 
-                            ' DeleteAllContents also removes anything added to the folder after
-                            ' the scan.
-                            My.Computer.FileSystem.DeleteDirectory(fname, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
+                            ' A folder that got contents after the scan is left, with them.
+                            My.Computer.FileSystem.DeleteDirectory(fname, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
                         End If
                     Catch ex As Exception
                     End Try
@@ -400,18 +410,19 @@ Partial Public Class frmFolderCleaner
                     Try
                         If My.Computer.FileSystem.DirectoryExists(fname) = True Then
 
-                            My.Computer.FileSystem.DeleteDirectory(fname, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
+                            My.Computer.FileSystem.DeleteDirectory(fname, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
                         End If
                     Catch ex As Exception
                     End Try
                 End If
-                ' The row is removed even when the delete failed, because errors are ignored.
-                itm.Remove()
+                ' A row whose delete failed stays listed.
+                If Not (File.Exists(fname) OrElse Directory.Exists(fname)) Then itm.Remove()
             End If
 
         Next
 
-        ' The message appears only once every row is gone. Unselected rows suppress it.
+        ' The message appears only once every row is gone. Unselected rows, and rows whose delete
+        ' failed, suppress it.
         If lb.Items.Count = 0 Then
             MessageBoxEx.Show("全部文件和目录已被成功删除！", "操作完成", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -445,7 +456,7 @@ Partial Public Class frmFolderCleaner
             Dim i As Integer
             For i = 0 To frmSettings.lbIgnore.Items.Count - 1
                 ' Ignore entries match as substrings, so an entry excludes every path that
-                ' contains it. AddFolder instead requires an exact match.
+                ' contains it. AddFolder matches the same way.
                 If items.Contains(frmSettings.lbIgnore.Items(i)) Then
                     Exit Sub
 
@@ -493,7 +504,7 @@ Partial Public Class frmFolderCleaner
     Public Sub AddFolder(ByVal items As String)
         Try
 
-            If frmSettings.lbIgnore.Items.Contains(items) = True Then Exit Sub
+            If frmSettings.lbIgnore.Items.Cast(Of String).Any(Function(ignored) items.Contains(ignored)) Then Exit Sub
 
             Dim fmtfile As String = "N/A"
 
