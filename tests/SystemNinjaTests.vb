@@ -276,6 +276,14 @@ Public Class SystemNinjaTests
         form.btnStartupRefresh.PerformClick()
         Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunOnce", "Setup2", Nothing))
         Assert.DoesNotContain(StartupRows(form), Function(row) row.StartsWith("Setup2|"))
+
+        ' Without a WOW6432Node Run key (32-bit Windows), as with any absent key, no row is added.
+        Registry.LocalMachine.DeleteSubKeyTree("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
+        Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", "uTorrent", "ut.exe")
+        form.btnStartupRefresh.PerformClick()
+        Registry.LocalMachine.CreateSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
+        Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("uTorrent")
+        Assert.Single(StartupRows(form), Function(row) row.StartsWith("uTorrent|"))
     End Sub
 
     Private Shared Function StartupRows(ByVal form As UIControl) As String()

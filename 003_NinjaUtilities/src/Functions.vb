@@ -14,14 +14,16 @@ Module Functions
     ''' </summary>
     Private itm As ListViewItem
     ''' <summary>
-    ''' Binds ExtractIconExA, the ANSI form. Each handle comes back through a ByRef Integer that
-    ''' stays 0 when nothing is extracted. nIcons is the number of icons to pull from nIconIndex
+    ''' Binds ExtractIconExW, the Unicode form. Each handle comes back through a ByRef IntPtr that
+    ''' stays zero when nothing is extracted. nIcons is the number of icons to pull from nIconIndex
     ''' onward.
     ''' </summary>
-    Declare Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExA" _
+    Declare Unicode Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExW" _
     (ByVal lpszFile As String, ByVal nIconIndex As Integer, _
-    ByRef phiconLarge As Integer, ByRef phiconSmall As Integer, _
+    ByRef phiconLarge As IntPtr, ByRef phiconSmall As IntPtr, _
     ByVal nIcons As Integer) As Integer
+    ''' <summary>Frees an icon handle that the shell handed out.</summary>
+    Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
     ''' <summary>
     ''' Three cells per row: name, type label, description. This matches the three columns the
     ''' startup list is filled with.
@@ -88,7 +90,7 @@ Module Functions
         End If
         ' The value names under Run are what get listed and described. The command lines stored as
         ' the values are not read.
-        key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
         Dim xkey1 = key.GetValueNames
         Dim i As Integer
         ' UBound of an empty name array is -1, so a key with no values adds no rows.
@@ -106,10 +108,10 @@ Module Functions
         On Error Resume Next
         ' On 64-bit Windows, this key holds the Run entries written by 32-bit programs, so it
         ' lists entries separate from the HKLM Run key above.
-        key = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True)
+        key = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
         Dim xkey1_1 = key.GetValueNames
         Dim ii As Integer
-        For ii = 0 To UBound(key.GetValueNames)
+        For ii = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(ii)
             str(1) = "注册表运行"
             str(2) = recog.GetDetails(key.GetValueNames(ii))
@@ -118,10 +120,10 @@ Module Functions
         Next ii
 
         On Error Resume Next
-        key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
         Dim xkey2 = key.GetValueNames
         Dim i1 As Integer
-        For i1 = 0 To UBound(key.GetValueNames)
+        For i1 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i1)
             str(1) = "注册表运行"
             str(2) = recog.GetDetails(key.GetValueNames(i1))
@@ -130,10 +132,10 @@ Module Functions
         Next i1
 
         On Error Resume Next
-        key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
         Dim xkey3 = key.GetValueNames
         Dim i2 As Integer
-        For i2 = 0 To UBound(key.GetValueNames)
+        For i2 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i2)
             ' RunOnce rows get their own type label so they can be told apart from Run rows in the
             ' same list.
@@ -144,9 +146,9 @@ Module Functions
         Next i2
         On Error Resume Next
         Dim i3 As Integer
-        key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
         Dim xkey4 = key.GetValueNames
-        For i3 = 0 To UBound(key.GetValueNames)
+        For i3 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i3)
             str(1) = "注册表仅运行一次"
             str(2) = recog.GetDetails(key.GetValueNames(i3))
@@ -161,20 +163,22 @@ Module Functions
     ''' the same extraction.
     ''' </summary>
     Function ReturnIcon(ByVal Path As String, ByVal Index As Integer, Optional ByVal small As Boolean = False) As Icon
-        Dim ic, smic As Integer
+        Dim ic, smic As IntPtr
         ' One icon is requested, so at most one large and one small handle come back.
         ExtractIcon(Path, Index, ic, smic, 1)
 
-        ' ic stays 0 when the index is out of range or the file has no icon at that position.
+        ' ic stays zero when the index is out of range or the file has no icon at that position.
         ' Falling back to index 0 still gives the file a picture.
-        If ic = 0 Then
+        If ic = IntPtr.Zero Then
             ExtractIcon(Path, 0, ic, smic, 1)
         End If
 
-        ' A nonzero Integer counts as True here, so this tests that a large handle was returned,
-        ' even when the small one is wanted.
-        If ic Then Return Icon.FromHandle(New IntPtr(If(small, smic, ic)))
-        Return Nothing
+        ' This tests that a large handle was returned, even when the small one is wanted.
+        If ic = IntPtr.Zero Then Return Nothing
+        ' The icon made from a handle doesn't own it, so a copy is returned and both handles freed.
+        ReturnIcon = Icon.FromHandle(If(small, smic, ic)).Clone()
+        DestroyIcon(ic)
+        DestroyIcon(smic)
     End Function
 
     ''' <summary>
@@ -649,10 +653,10 @@ Module Functions
             End If
             UIControl.ProgressBar1.Value = 65
 
-            If util.ProcessRunning("isUIControl.notify") Then
-                UIControl.notify.BalloonTipText = phase1 & "<isUIControl.notify.exe>"
+            If util.ProcessRunning("isnotify") Then
+                UIControl.notify.BalloonTipText = phase1 & "<isnotify.exe>"
                 UIControl.notify.ShowBalloonTip(5)
-                util.EndProcess("isUIControl.notify")
+                util.EndProcess("isnotify")
             End If
             UIControl.ProgressBar1.Value = 66
 

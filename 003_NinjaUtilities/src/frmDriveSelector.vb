@@ -61,6 +61,8 @@ Public Class frmDriveSelector
             Dim ico As Icon = System.Drawing.Icon.FromHandle(shfi.hIcon)
 
             ImageList1.Images.Add(ico)
+            ' The image list keeps its own copy, so the shell's handle is freed here.
+            DestroyIcon(shfi.hIcon)
 
             ' Icon index equals the number of images added before it, so items and icons stay
             ' paired only while each pass adds one of each.

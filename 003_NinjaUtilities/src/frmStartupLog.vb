@@ -128,9 +128,9 @@ Public Class frmStartupLog
         ' Run key, a denied open or any later failure is skipped statement by statement, so the
         ' rest of the report is still built.
         On Error Resume Next
-        ' Passing True asks for write access. Under LocalMachine that usually needs elevation, and
-        ' a denied open raises an error that the handler above skips.
-        StartupKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        ' The keys are only read, so they are opened without write access, which under
+        ' LocalMachine would need elevation.
+        StartupKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
 
         'Show all values in this key.
         StartupKey.GetValueNames()
@@ -142,7 +142,7 @@ Public Class frmStartupLog
         Next i
 
         On Error Resume Next
-        StartupKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        StartupKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
         'Show all values in this key.
         StartupKey.GetValueNames()
         Dim j As Integer
@@ -151,7 +151,7 @@ Public Class frmStartupLog
         Next j
 
         On Error Resume Next
-        StartupKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        StartupKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
         'Show all values in this key.
         StartupKey.GetValueNames()
         Dim l As Integer
@@ -160,7 +160,7 @@ Public Class frmStartupLog
         Next l
 
         On Error Resume Next
-        StartupKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        StartupKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
         'Show all values in this key.
         StartupKey.GetValueNames()
         Dim k As Integer
@@ -296,12 +296,6 @@ Public Class frmStartupLog
             bbLog.Items.Add("")
         End If
 
-        If bbLog.Items.Contains("CTsysVol") = True Then
-            bbLog.Items.Add("CTsysVol:")
-            bbLog.Items.Add("Creative sound card volume controls. Can be deleted.")
-            bbLog.Items.Add("")
-        End If
-
         If bbLog.Items.Contains("Malwarebytes' Anti-Malware") = True Then
             bbLog.Items.Add("Malwarebytes' Anti-Malware:")
             bbLog.Items.Add("Sets Malwarebytes Anti-Malware realtime protection module to start with Windows.")
@@ -333,7 +327,7 @@ Public Class frmStartupLog
 
             ' The scheduler log is read from a copy at C:\TASKLOG.txt. The copy is deleted after
             ' reading, so no file is left behind once the read succeeds.
-            My.Computer.FileSystem.CopyFile("C:\Windows\Tasks\SCHEDLGU.TXT", "C:\TASKLOG.txt")
+            My.Computer.FileSystem.CopyFile("C:\Windows\Tasks\SCHEDLGU.TXT", "C:\TASKLOG.txt", True)
 
             If My.Computer.FileSystem.FileExists("C:\TASKLOG.txt") Then
 
