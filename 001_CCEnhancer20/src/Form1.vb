@@ -310,6 +310,7 @@ Public Class Form1
         Dim sw2 As New Stopwatch
         Dim speed As Double = -1
         Dim readCount As Integer = 0
+        Dim readBytes As Integer = 0
 
         Do
 
@@ -336,11 +337,13 @@ Public Class Form1
             sw2.Stop()
 
             readCount += 1
+            readBytes += ThisTime
 
             If readCount >= 5 Then
-                speed = 20480 / (sw2.ElapsedMilliseconds / 1000)
+                speed = readBytes / sw2.Elapsed.TotalSeconds
                 sw2.Reset()
                 readCount = 0
+                readBytes = 0
             End If
 
         Loop

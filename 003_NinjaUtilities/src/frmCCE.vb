@@ -161,6 +161,7 @@ Public Class frmCCE
         Dim oneSecondTimer As New Stopwatch()
         Dim bytesPerSecond As Double = -1
         Dim bytesPerSecondCalculationCount As Integer = 0
+        Dim bytesSinceCalculation As Integer = 0
 
         Dim fullBytesDownloaded As Integer
         Dim readedBytes As Integer
@@ -190,10 +191,12 @@ Public Class frmCCE
             oneSecondTimer.Stop()
 
             bytesPerSecondCalculationCount = bytesPerSecondCalculationCount + 1
+            bytesSinceCalculation = bytesSinceCalculation + readedBytes
             If bytesPerSecondCalculationCount >= 5 Then
-                bytesPerSecond = (4096 * 5) / (oneSecondTimer.ElapsedMilliseconds / 1000)
+                bytesPerSecond = bytesSinceCalculation / oneSecondTimer.Elapsed.TotalSeconds
                 oneSecondTimer.Reset()
                 bytesPerSecondCalculationCount = 0
+                bytesSinceCalculation = 0
             End If
 
         End While

@@ -155,6 +155,7 @@ Public Class frmUpdate
         Speed = -1
 
         Dim i As Integer = 0 'loop counter
+        Dim readSinceSpeed As Integer = 0 'bytes read since the last speed reading
 
         'while downloading
         While True
@@ -185,13 +186,15 @@ Public Class frmUpdate
             speedWatch.Stop()
 
             i += 1
+            readSinceSpeed += readings
             'calculate speed if loop counter is at the sync value
 
             If (i >= 5) Then
-                Speed = 20480 / (speedWatch.ElapsedMilliseconds / 1000)
+                Speed = readSinceSpeed / speedWatch.Elapsed.TotalSeconds
 
                 speedWatch.Reset()
                 i = 0
+                readSinceSpeed = 0
             End If
         End While
         'close the response stream when EOF is hit
