@@ -1,4 +1,4 @@
 #!/usr/bin/env bash
 # Starts System Ninja.
 . "$(dirname "$0")/machine.sh"
-mono "$here/003_NinjaUtilities/src/bin/Debug/NinjaUtilities.exe" "$@"
+mono "$here/NinjaUtilities/src/bin/Debug/NinjaUtilities.exe" "$@"
