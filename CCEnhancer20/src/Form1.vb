@@ -226,7 +226,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
+    Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
         Cursor = Cursors.WaitCursor
 
         Try
@@ -252,18 +252,18 @@ Public Class Form1
         theResponse.Close()
 
         If Functions.ProcessRunning("ccleaner") = True Then
-            For Each A1P As Process In Process.GetProcessesByName("ccleaner")
+            For Each proc As Process In Process.GetProcessesByName("ccleaner")
                 Try
-                    A1P.Kill()
+                    proc.Kill()
                 Catch ex As Exception
 
                 End Try
             Next
         End If
         If Functions.ProcessRunning("ccleaner64") = True Then
-            For Each A1P As Process In Process.GetProcessesByName("ccleaner64")
+            For Each proc As Process In Process.GetProcessesByName("ccleaner64")
                 Try
-                    A1P.Kill()
+                    proc.Kill()
                 Catch ex As Exception
 
                 End Try
@@ -381,9 +381,9 @@ Public Class Form1
                 End If
                 exePath = MySelectedPath & If(My.Computer.FileSystem.FileExists(MySelectedPath & "\CCleaner.exe"), "\CCleaner.exe", "\CCleaner64.exe")
 
-                For Each A1P As Process In Process.GetProcessesByName("ccleaner").Concat(Process.GetProcessesByName("ccleaner64"))
+                For Each proc As Process In Process.GetProcessesByName("ccleaner").Concat(Process.GetProcessesByName("ccleaner64"))
                     Try
-                        A1P.Kill()
+                        proc.Kill()
                     Catch ex As Exception
 
                     End Try

@@ -196,7 +196,7 @@ Public Class frmAnalyze
     ''' Stores the cursor's offset from the form's top-left corner. For example, with the cursor at
     ''' X 500 and the form at Left 300, x is 200.
     ''' </summary>
-    Private Sub Panel5_Down(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
+    Private Sub Panel1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
         doDrag = True
         x = System.Windows.Forms.Cursor.Position.X - Me.Left
         y = System.Windows.Forms.Cursor.Position.Y - Me.Top
@@ -204,7 +204,7 @@ Public Class frmAnalyze
     ''' <summary>
     ''' Keeps that offset while dragging. With the cursor at X 600, Left becomes 400.
     ''' </summary>
-    Private Sub Panel4_Move(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
+    Private Sub Panel1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         If (doDrag = True) Then
             Me.Top = System.Windows.Forms.Cursor.Position.Y - y
             Me.Left = System.Windows.Forms.Cursor.Position.X - x
@@ -213,7 +213,7 @@ Public Class frmAnalyze
     ''' <summary>
     ''' Ends the drag so later moves over the panel no longer shift the form.
     ''' </summary>
-    Private Sub Panel4_Drop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseUp
+    Private Sub Panel1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseUp
         doDrag = False
     End Sub
 End Class

@@ -7,19 +7,19 @@ Public Class frmCCE
     Dim path As String
     Dim whereToSave As String
 
-    Private Sub PictureBox2_MouseOver(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseHover
+    Private Sub btnDownload_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseHover
         btnDownload.Image = My.Resources.DownloadLatestover
     End Sub
 
-    Private Sub PictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseDown
+    Private Sub btnDownload_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseDown
         btnDownload.Image = My.Resources.DownloadLatestdown
     End Sub
 
-    Private Sub PictureBox2_MouseRelease(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseLeave
+    Private Sub btnDownload_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDownload.MouseLeave
         btnDownload.Image = My.Resources.DownloadLatest
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCCE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Dim regValue As Object = Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\CCleaner", Nothing, Nothing)
@@ -96,9 +96,9 @@ Public Class frmCCE
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
 
         Dim ccleaner() As Process = Process.GetProcessesByName("ccleaner")
-        For Each pl As Process In ccleaner
+        For Each proc As Process In ccleaner
             Try
-                pl.Kill()
+                proc.Kill()
             Catch ex As Exception
             End Try
         Next
@@ -110,23 +110,23 @@ Public Class frmCCE
         Catch ex As Exception
         End Try
 
-        Dim level As HttpWebRequest
-        Dim frp As HttpWebResponse
+        Dim request As HttpWebRequest
+        Dim response As HttpWebResponse
         Try
-            level = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
-            frp = level.GetResponse()
+            request = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
+            response = request.GetResponse()
             txtFileName.Text = "https://content.brightfield.example/files/winapp2.ini"
         Catch ex As Exception
             Try
-                level = WebRequest.Create("https://www.uploadcentral.com/brightfield/winapp2.ini")
-                frp = level.GetResponse()
+                request = WebRequest.Create("https://www.uploadcentral.com/brightfield/winapp2.ini")
+                response = request.GetResponse()
                 txtFileName.Text = "https://www.uploadcentral.com/brightfield/winapp2.ini"
             Catch ex1 As Exception
                 MsgBox("Could not make a connection to the Brightfield Labs server or the Upload Central server. Please see our online help for assistance.")
                 Exit Sub
             End Try
         End Try
-        frp.Close()
+        response.Close()
 
         whereToSave = path & "\winapp2.ini"
         txtFileName.Enabled = False
@@ -265,26 +265,26 @@ Public Class frmCCE
             End If
 
             Dim ccleaner() As Process = Process.GetProcessesByName("ccleaner")
-            For Each pl As Process In ccleaner
+            For Each proc As Process In ccleaner
                 Try
-                    pl.Kill()
+                    proc.Kill()
                 Catch ex As Exception
                 End Try
             Next
 
 
             txtFileName.Text = "https://content.brightfield.example/files/winapp2.ini"
-            Dim level As HttpWebRequest
-            Dim frp As HttpWebResponse
+            Dim request As HttpWebRequest
+            Dim response As HttpWebResponse
             Try
-                level = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
-                frp = level.GetResponse()
+                request = WebRequest.Create("https://content.brightfield.example/files/winapp2.ini")
+                response = request.GetResponse()
             Catch ex As Exception
                 MsgBox("Could not make a connection to the Brightfield Labs server.")
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
-            frp.Close()
+            response.Close()
             whereToSave = path & "\winapp2.ini"
             txtFileName.Enabled = False
             btnDownload.Enabled = False

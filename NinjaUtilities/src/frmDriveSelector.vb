@@ -36,7 +36,7 @@ Public Class frmDriveSelector
 
     Private nIndex = 0
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDriveSelector_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lbDrives.Items.Clear()
         lbDrives.Columns.Clear()
         lbDrives.Columns.Add("选择要扫描的驱动器。", 230, HorizontalAlignment.Left)

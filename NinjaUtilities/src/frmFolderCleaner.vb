@@ -10,7 +10,7 @@ Partial Public Class frmFolderCleaner
     Dim str(2) As String
     Dim itm As ListViewItem
 
-    Private Sub btnSelectFolder_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+    Private Sub btnSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         Dim objFolderDlg As New FolderBrowserDialog
         objFolderDlg.ShowNewFolderButton = False
         objFolderDlg.Description = "请选择一个文件夹让忍者扫描垃圾文件。"
@@ -19,7 +19,7 @@ Partial Public Class frmFolderCleaner
         End If
     End Sub
 
-    Private Sub btnScan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalyse.Click
+    Private Sub btnAnalyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalyse.Click
         ' txtFolder is read-only and only set by the folder dialog, but it may still be empty.
         If My.Computer.FileSystem.DirectoryExists(txtFolder.Text) = False Then
             MessageBoxEx.Show("你必须选择一个有效的路径扫描垃圾文件。", "请选择一个目录", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -45,7 +45,7 @@ Partial Public Class frmFolderCleaner
 
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub frmFolderCleaner_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         doDrag = True
         ' This stores the cursor offset from the window corner. For example, with the cursor at
         ' 500 and Left at 300, x is 200, and moving the cursor to 600 puts Left at 400.
@@ -53,14 +53,14 @@ Partial Public Class frmFolderCleaner
         y = Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmFolderCleaner_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If doDrag Then
             Me.Top = Cursor.Position.Y - y
             Me.Left = Cursor.Position.X - x
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+    Private Sub frmFolderCleaner_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         doDrag = False
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class frmFolderCleaner
         Next
     End Function
 
-    Private Sub worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
+    Private Sub AnalysisWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
         Dim folder As String
 
         AnalysisWorker.WorkerSupportsCancellation = True
@@ -253,7 +253,7 @@ Partial Public Class frmFolderCleaner
     End Sub
 
 
-    Private Sub bgrLongProcess_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles AnalysisWorker.RunWorkerCompleted
+    Private Sub AnalysisWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles AnalysisWorker.RunWorkerCompleted
         settings.Enabled = True
         btnAnalyse.Enabled = True
         If lb.Items.Count <> 0 Then
@@ -279,7 +279,7 @@ Partial Public Class frmFolderCleaner
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         On Error Resume Next
 
         ' This only sets a flag. The scan stops the next time ScanFiles polls it.
@@ -289,7 +289,7 @@ Partial Public Class frmFolderCleaner
 
     Dim m_SortingColumn As ColumnHeader
 
-    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lb.ColumnClick
+    Private Sub lb_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lb.ColumnClick
         Dim new_sorting_column As ColumnHeader = lb.Columns(e.Column)
 
         Dim sort_order As System.Windows.Forms.SortOrder
@@ -361,20 +361,20 @@ Partial Public Class frmFolderCleaner
     ''' <summary>
     ''' Dragging the title panel moves the window the same way as dragging the form.
     ''' </summary>
-    Private Sub Panel5_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseDown
+    Private Sub Panel2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseDown
         doDrag = True
         x = Cursor.Position.X - Me.Left
         y = Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Panel4_Move(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseMove
+    Private Sub Panel2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseMove
         If doDrag Then
             Me.Top = Cursor.Position.Y - y
             Me.Left = Cursor.Position.X - x
         End If
     End Sub
 
-    Private Sub Panel4_Drop(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseUp
+    Private Sub Panel2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseUp
         doDrag = False
     End Sub
 

@@ -9,7 +9,7 @@ Public Class frmUpdate
     Dim theResponse As HttpWebResponse
     Dim theRequest As HttpWebRequest
 
-    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmUpdate_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         'show the form
         btnLoad.PerformClick()
         MessageBoxEx.EnableGlass = False
@@ -55,7 +55,7 @@ Public Class frmUpdate
 
 
     Dim util As New DotNetUtils.vbUtils
-    Sub close1() Handles Me.FormClosed
+    Sub frmUpdate_FormClosed() Handles Me.FormClosed
         Me.Dispose()
     End Sub
 
@@ -258,20 +258,20 @@ Public Class frmUpdate
 
     Private x, y As Integer
 
-    Private Sub Panel5_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
         doDrag = True
         x = Cursor.Position.X - Me.Left
         y = Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Panel4_Move(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
+    Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         If doDrag Then
             Me.Top = Cursor.Position.Y - y
             Me.Left = Cursor.Position.X - x
         End If
     End Sub
 
-    Private Sub Panel4_Drop(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseUp
+    Private Sub Panel1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseUp
         doDrag = False
     End Sub
 End Class
