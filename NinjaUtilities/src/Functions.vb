@@ -46,7 +46,6 @@ Module Functions
         UIControl.lbStartup.Items.Clear()
         Dim key As RegistryKey
         Dim item As String
-        Dim item2 As String
         If My.Computer.FileSystem.DirectoryExists("C:\Windows\Tasks") Then
             ' SearchTopLevelOnly leaves out tasks stored in subfolders of the Tasks folder.
             For Each item In My.Computer.FileSystem.GetFiles("C:\Windows\Tasks", FileIO.SearchOption.SearchTopLevelOnly)
@@ -91,7 +90,6 @@ Module Functions
         ' The value names under Run are what get listed and described. The command lines stored as
         ' the values are not read.
         key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        Dim xkey1 = key.GetValueNames
         Dim i As Integer
         ' UBound of an empty name array is -1, so a key with no values adds no rows.
         For i = 0 To UBound(key.GetValueNames)
@@ -109,7 +107,6 @@ Module Functions
         ' On 64-bit Windows, this key holds the Run entries written by 32-bit programs, so it
         ' lists entries separate from the HKLM Run key above.
         key = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
-        Dim xkey1_1 = key.GetValueNames
         Dim ii As Integer
         For ii = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(ii)
@@ -121,7 +118,6 @@ Module Functions
 
         On Error Resume Next
         key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        Dim xkey2 = key.GetValueNames
         Dim i1 As Integer
         For i1 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i1)
@@ -133,7 +129,6 @@ Module Functions
 
         On Error Resume Next
         key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
-        Dim xkey3 = key.GetValueNames
         Dim i2 As Integer
         For i2 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i2)
@@ -147,7 +142,6 @@ Module Functions
         On Error Resume Next
         Dim i3 As Integer
         key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
-        Dim xkey4 = key.GetValueNames
         For i3 = 0 To If(key Is Nothing, -1, UBound(key.GetValueNames))
             str(0) = key.GetValueNames(i3)
             str(1) = "注册表仅运行一次"
@@ -189,13 +183,13 @@ Module Functions
     Sub EndMalicious()
         ' Each balloon is this prefix followed by the process name in angle brackets with ".exe"
         ' added. The lookup itself uses the bare name.
-        Dim phase1 As String = "System Ninja 终止一个被关联的恶意进程： "
+        Dim balloonPrefix As String = "System Ninja 终止一个被关联的恶意进程： "
 
         ' Any exception stops the remaining checks. The progress bar then stays at the last value
         ' reached, no final balloon is shown, and the process list is still refreshed below.
         Try
             If util.ProcessRunning("searchsettings") Then
-                UIControl.notify.BalloonTipText = phase1 & "<searchsettings.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<searchsettings.exe>"
                 ' The balloon is shown before the process is ended, so the user sees which process
                 ' was hit even if EndProcess then throws.
                 UIControl.notify.ShowBalloonTip(5)
@@ -206,636 +200,636 @@ Module Functions
             UIControl.ProgressBar1.Value = 1
 
             If util.ProcessRunning("vistadrive") Then
-                UIControl.notify.BalloonTipText = phase1 & "<vistadrive.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<vistadrive.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("vistadrive")
             End If
             UIControl.ProgressBar1.Value = 2
 
             If util.ProcessRunning("flashget") Then
-                UIControl.notify.BalloonTipText = phase1 & "<flashget.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<flashget.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("flashget")
             End If
             UIControl.ProgressBar1.Value = 3
 
             If util.ProcessRunning("freezescreensaver") Then
-                UIControl.notify.BalloonTipText = phase1 & "<freezescreensaver.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<freezescreensaver.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("freezescreensaver")
             End If
             UIControl.ProgressBar1.Value = 4
 
             If util.ProcessRunning("rlvknlg") Then
-                UIControl.notify.BalloonTipText = phase1 & "<rlvknlg.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<rlvknlg.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("rlvknlg")
             End If
             UIControl.ProgressBar1.Value = 5
 
             If util.ProcessRunning("oeaddon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<oeaddon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<oeaddon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("oeaddon")
             End If
             UIControl.ProgressBar1.Value = 6
 
             If util.ProcessRunning("nnrun") Then
-                UIControl.notify.BalloonTipText = phase1 & "<nnrun.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<nnrun.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("nnrun")
             End If
             UIControl.ProgressBar1.Value = 7
 
             If util.ProcessRunning("icon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<icon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<icon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("icon")
             End If
             UIControl.ProgressBar1.Value = 8
 
             If util.ProcessRunning("m3impipe") Then
-                UIControl.notify.BalloonTipText = phase1 & "<m3impipe.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<m3impipe.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("m3impipe")
             End If
             UIControl.ProgressBar1.Value = 9
 
             If util.ProcessRunning("uaservice") Then
-                UIControl.notify.BalloonTipText = phase1 & "<uaservice.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<uaservice.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("uaservice")
             End If
             UIControl.ProgressBar1.Value = 10
 
             If util.ProcessRunning("pcs") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pcs.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pcs.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pcs")
             End If
             UIControl.ProgressBar1.Value = 11
 
             If util.ProcessRunning("winsys2") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winsys2.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winsys2.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winsys2")
             End If
             UIControl.ProgressBar1.Value = 12
 
             If util.ProcessRunning("tbps") Then
-                UIControl.notify.BalloonTipText = phase1 & "<tbps.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<tbps.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("tbps")
             End If
             UIControl.ProgressBar1.Value = 13
 
             If util.ProcessRunning("b2bupdate") Then
-                UIControl.notify.BalloonTipText = phase1 & "<b2bupdate.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<b2bupdate.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("b2bupdate")
             End If
             UIControl.ProgressBar1.Value = 14
 
             If util.ProcessRunning("netsurf") Then
-                UIControl.notify.BalloonTipText = phase1 & "<netsurf.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<netsurf.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("netsurf")
             End If
             UIControl.ProgressBar1.Value = 15
 
             If util.ProcessRunning("slsk") Then
-                UIControl.notify.BalloonTipText = phase1 & "<slsk.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<slsk.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("slsk")
             End If
             UIControl.ProgressBar1.Value = 16
 
             If util.ProcessRunning("dssagent") Then
-                UIControl.notify.BalloonTipText = phase1 & "<dssagent.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<dssagent.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("dssagent")
             End If
             UIControl.ProgressBar1.Value = 17
 
             If util.ProcessRunning("partygaming") Then
-                UIControl.notify.BalloonTipText = phase1 & "<partygaming.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<partygaming.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("partygaming")
             End If
             UIControl.ProgressBar1.Value = 18
 
             If util.ProcessRunning("safeshare") Then
-                UIControl.notify.BalloonTipText = phase1 & "<safeshare.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<safeshare.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("safeshare")
             End If
             UIControl.ProgressBar1.Value = 19
 
             If util.ProcessRunning("sbinst") Then
-                UIControl.notify.BalloonTipText = phase1 & "<sbinst.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<sbinst.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("sbinst")
             End If
             UIControl.ProgressBar1.Value = 20
 
             If util.ProcessRunning("sbtv") Then
-                UIControl.notify.BalloonTipText = phase1 & "<sbtv.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<sbtv.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("sbtv")
             End If
             UIControl.ProgressBar1.Value = 21
 
             If util.ProcessRunning("stillmnt") Then
-                UIControl.notify.BalloonTipText = phase1 & "<stillmnt.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<stillmnt.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("stillmnt")
             End If
             UIControl.ProgressBar1.Value = 22
 
             If util.ProcessRunning("tbpssvc") Then
-                UIControl.notify.BalloonTipText = phase1 & "<tbpssvc.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<tbpssvc.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("tbpssvc")
             End If
             UIControl.ProgressBar1.Value = 23
 
             If util.ProcessRunning("uss") Then
-                UIControl.notify.BalloonTipText = phase1 & "<uss.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<uss.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("uss")
             End If
             UIControl.ProgressBar1.Value = 24
 
             If util.ProcessRunning("zbsrv") Then
-                UIControl.notify.BalloonTipText = phase1 & "<zbsrv.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<zbsrv.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("zbsrv")
             End If
             UIControl.ProgressBar1.Value = 25
 
             If util.ProcessRunning("qxchost") Then
-                UIControl.notify.BalloonTipText = phase1 & "<qxchost.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<qxchost.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("qxchost")
             End If
             UIControl.ProgressBar1.Value = 26
 
             If util.ProcessRunning("qwerty12") Then
-                UIControl.notify.BalloonTipText = phase1 & "<qwerty12.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<qwerty12.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("qwerty12")
             End If
             UIControl.ProgressBar1.Value = 27
 
             If util.ProcessRunning("semanticinsight") Then
-                UIControl.notify.BalloonTipText = phase1 & "<semanticinsight.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<semanticinsight.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("semanticinsight")
             End If
             UIControl.ProgressBar1.Value = 28
 
             If util.ProcessRunning("seekmo") Then
-                UIControl.notify.BalloonTipText = phase1 & "<seekmo.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<seekmo.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("seekmo")
             End If
             UIControl.ProgressBar1.Value = 29
 
             If util.ProcessRunning("seekeen") Then
-                UIControl.notify.BalloonTipText = phase1 & "<seekeen.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<seekeen.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("seekeen")
             End If
             UIControl.ProgressBar1.Value = 30
 
             If util.ProcessRunning("nvctrl") Then
-                UIControl.notify.BalloonTipText = phase1 & "<nvctrl.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<nvctrl.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("nvctrl")
             End If
             UIControl.ProgressBar1.Value = 31
 
             If util.ProcessRunning("nusrmgr") Then
-                UIControl.notify.BalloonTipText = phase1 & "<nusrmgr.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<nusrmgr.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("nusrmgr")
             End If
             UIControl.ProgressBar1.Value = 32
 
             If util.ProcessRunning("ntsrv") Then
-                UIControl.notify.BalloonTipText = phase1 & "<ntsrv.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<ntsrv.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("ntsrv")
             End If
             UIControl.ProgressBar1.Value = 33
 
             If util.ProcessRunning("ntft") Then
-                UIControl.notify.BalloonTipText = phase1 & "<ntft.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<ntft.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("ntft")
             End If
             UIControl.ProgressBar1.Value = 34
 
             If util.ProcessRunning("topsearch") Then
-                UIControl.notify.BalloonTipText = phase1 & "<topsearch.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<topsearch.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("topsearch")
             End If
             UIControl.ProgressBar1.Value = 35
 
             If util.ProcessRunning("retadpu72") Then
-                UIControl.notify.BalloonTipText = phase1 & "<retadpu72.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<retadpu72.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("retadpu72")
             End If
             UIControl.ProgressBar1.Value = 36
 
             If util.ProcessRunning("retadpu11") Then
-                UIControl.notify.BalloonTipText = phase1 & "<retadpu11.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<retadpu11.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("retadpu11")
             End If
             UIControl.ProgressBar1.Value = 37
 
             If util.ProcessRunning("regscan") Then
-                UIControl.notify.BalloonTipText = phase1 & "<regscan.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<regscan.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("regscan")
             End If
             UIControl.ProgressBar1.Value = 38
 
             If util.ProcessRunning("registrydefender") Then
-                UIControl.notify.BalloonTipText = phase1 & "<registrydefender.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<registrydefender.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("registrydefender")
             End If
             UIControl.ProgressBar1.Value = 39
 
             If util.ProcessRunning("reader_s") Then
-                UIControl.notify.BalloonTipText = phase1 & "<reader_s.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<reader_s.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("reader_s")
             End If
             UIControl.ProgressBar1.Value = 40
 
             If util.ProcessRunning("redistributor") Then
-                UIControl.notify.BalloonTipText = phase1 & "<redistributor.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<redistributor.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("redistributor")
             End If
             UIControl.ProgressBar1.Value = 41
 
             If util.ProcessRunning("ramsaverpro") Then
-                UIControl.notify.BalloonTipText = phase1 & "<ramsaverpro.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<ramsaverpro.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("ramsaverpro")
             End If
             UIControl.ProgressBar1.Value = 42
 
             If util.ProcessRunning("pvmodule") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pvmodule.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pvmodule.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pvmodule")
             End If
             UIControl.ProgressBar1.Value = 43
 
             If util.ProcessRunning("afinding") Then
-                UIControl.notify.BalloonTipText = phase1 & "<afinding.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<afinding.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("afinding")
             End If
             UIControl.ProgressBar1.Value = 44
 
             If util.ProcessRunning("actalert") Then
-                UIControl.notify.BalloonTipText = phase1 & "<actalert.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<actalert.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("actalert")
             End If
             UIControl.ProgressBar1.Value = 45
 
             If util.ProcessRunning("proxy") Then
-                UIControl.notify.BalloonTipText = phase1 & "<proxy.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<proxy.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("proxy")
             End If
             UIControl.ProgressBar1.Value = 46
 
             If util.ProcessRunning("private") Then
-                UIControl.notify.BalloonTipText = phase1 & "<private.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<private.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("private")
             End If
             UIControl.ProgressBar1.Value = 47
 
             If util.ProcessRunning("printer") Then
-                UIControl.notify.BalloonTipText = phase1 & "<printer.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<printer.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("printer")
             End If
             UIControl.ProgressBar1.Value = 48
 
             If util.ProcessRunning("precisiontime") Then
-                UIControl.notify.BalloonTipText = phase1 & "<precisiontime.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<precisiontime.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("precisiontime")
             End If
             UIControl.ProgressBar1.Value = 49
 
             If util.ProcessRunning("pokapoka79") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pokapoka79.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pokapoka79.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pokapoka79")
             End If
             UIControl.ProgressBar1.Value = 50
 
             If util.ProcessRunning("manager") Then
-                UIControl.notify.BalloonTipText = phase1 & "<manager.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<manager.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("manager")
             End If
             UIControl.ProgressBar1.Value = 51
 
             If util.ProcessRunning("pmsngr") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pmsngr.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pmsngr.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pmsngr")
             End If
             UIControl.ProgressBar1.Value = 52
 
             If util.ProcessRunning("pmmon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pmmon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pmmon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pmmon")
             End If
             UIControl.ProgressBar1.Value = 53
 
             If util.ProcessRunning("stopthepop") Then
-                UIControl.notify.BalloonTipText = phase1 & "<stopthepop.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<stopthepop.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("stopthepop")
             End If
             UIControl.ProgressBar1.Value = 54
 
             If util.ProcessRunning("p2pnetworking") Then
-                UIControl.notify.BalloonTipText = phase1 & "<p2pnetworking.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<p2pnetworking.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("p2pnetworking")
             End If
             UIControl.ProgressBar1.Value = 55
 
             If util.ProcessRunning("sysdxvid") Then
-                UIControl.notify.BalloonTipText = phase1 & "<sysdxvid.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<sysdxvid.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("sysdxvid")
             End If
             UIControl.ProgressBar1.Value = 56
 
             If util.ProcessRunning("ghynf") Then
-                UIControl.notify.BalloonTipText = phase1 & "<ghynf.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<ghynf.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("ghynf")
             End If
             UIControl.ProgressBar1.Value = 57
 
             If util.ProcessRunning("bearflix") Then
-                UIControl.notify.BalloonTipText = phase1 & "<bearflix.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<bearflix.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("bearflix")
             End If
             UIControl.ProgressBar1.Value = 58
 
             If util.ProcessRunning("nobicyt") Then
-                UIControl.notify.BalloonTipText = phase1 & "<nobicyt.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<nobicyt.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("nobicyt")
             End If
             UIControl.ProgressBar1.Value = 59
 
             If util.ProcessRunning("ers_startupmon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<ers_startupmon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<ers_startupmon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("ers_startupmon")
             End If
             UIControl.ProgressBar1.Value = 60
 
             If util.ProcessRunning("cool") Then
-                UIControl.notify.BalloonTipText = phase1 & "<cool.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<cool.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("cool")
             End If
             UIControl.ProgressBar1.Value = 61
 
             If util.ProcessRunning("winstall") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winstall.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winstall.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winstall")
             End If
             UIControl.ProgressBar1.Value = 62
 
             If util.ProcessRunning("blockchecker") Then
-                UIControl.notify.BalloonTipText = phase1 & "<blockchecker.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<blockchecker.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("blockchecker")
             End If
             UIControl.ProgressBar1.Value = 63
 
             If util.ProcessRunning("winav") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winav.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winav.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winav")
             End If
             UIControl.ProgressBar1.Value = 64
 
             If util.ProcessRunning("personalweb") Then
-                UIControl.notify.BalloonTipText = phase1 & "<personalweb.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<personalweb.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("personalweb")
             End If
             UIControl.ProgressBar1.Value = 65
 
             If util.ProcessRunning("isnotify") Then
-                UIControl.notify.BalloonTipText = phase1 & "<isnotify.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<isnotify.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("isnotify")
             End If
             UIControl.ProgressBar1.Value = 66
 
             If util.ProcessRunning("pasmon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<pasmon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<pasmon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("pasmon")
             End If
             UIControl.ProgressBar1.Value = 67
 
             If util.ProcessRunning("n9nyb") Then
-                UIControl.notify.BalloonTipText = phase1 & "<n9nyb.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<n9nyb.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("n9nyb")
             End If
             UIControl.ProgressBar1.Value = 68
 
             If util.ProcessRunning("$sys$drmserver") Then
-                UIControl.notify.BalloonTipText = phase1 & "<$sys$drmserver.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<$sys$drmserver.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("$sys$drmserver")
             End If
             UIControl.ProgressBar1.Value = 69
 
             If util.ProcessRunning("icthis") Then
-                UIControl.notify.BalloonTipText = phase1 & "<icthis.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<icthis.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("icthis")
             End If
             UIControl.ProgressBar1.Value = 70
 
             If util.ProcessRunning("icmntr") Then
-                UIControl.notify.BalloonTipText = phase1 & "<icmntr.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<icmntr.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("icmntr")
             End If
             UIControl.ProgressBar1.Value = 71
 
             If util.ProcessRunning("bundle") Then
-                UIControl.notify.BalloonTipText = phase1 & "<bundle.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<bundle.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("bundle")
             End If
             UIControl.ProgressBar1.Value = 72
 
             If util.ProcessRunning("macidwe") Then
-                UIControl.notify.BalloonTipText = phase1 & "<macidwe.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<macidwe.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("macidwe")
             End If
             UIControl.ProgressBar1.Value = 73
 
             If util.ProcessRunning("dc6cw") Then
-                UIControl.notify.BalloonTipText = phase1 & "<dc6cw.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<dc6cw.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("dc6cw")
             End If
             UIControl.ProgressBar1.Value = 74
 
             If util.ProcessRunning("bargains") Then
-                UIControl.notify.BalloonTipText = phase1 & "<bargains.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<bargains.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("bargains")
             End If
             UIControl.ProgressBar1.Value = 75
 
             If util.ProcessRunning("uwasers") Then
-                UIControl.notify.BalloonTipText = phase1 & "<uwasers.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<uwasers.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("uwasers")
             End If
             UIControl.ProgressBar1.Value = 76
 
             If util.ProcessRunning("v6") Then
-                UIControl.notify.BalloonTipText = phase1 & "<v6.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<v6.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("v6")
             End If
             UIControl.ProgressBar1.Value = 77
 
             If util.ProcessRunning("webrebates") Then
-                UIControl.notify.BalloonTipText = phase1 & "<webrebates.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<webrebates.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("webrebates")
             End If
             UIControl.ProgressBar1.Value = 78
 
             If util.ProcessRunning("weatherstudio desktop") Then
-                UIControl.notify.BalloonTipText = phase1 & "<weatherstudio desktop.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<weatherstudio desktop.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("weatherstudio desktop")
             End If
             UIControl.ProgressBar1.Value = 80
             If util.ProcessRunning("webbuying") Then
-                UIControl.notify.BalloonTipText = phase1 & "<webbuying.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<webbuying.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("webbuying")
             End If
             UIControl.ProgressBar1.Value = 81
             If util.ProcessRunning("weatherontray") Then
-                UIControl.notify.BalloonTipText = phase1 & "<weatherontray.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<weatherontray.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("weatherontray")
             End If
             UIControl.ProgressBar1.Value = 82
             If util.ProcessRunning("mav_startupmon") Then
-                UIControl.notify.BalloonTipText = phase1 & "<mav_startupmon.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<mav_startupmon.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("mav_startupmon")
             End If
             UIControl.ProgressBar1.Value = 83
             If util.ProcessRunning("winpop") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winpop.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winpop.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winpop")
             End If
             UIControl.ProgressBar1.Value = 84
             If util.ProcessRunning("virusprotectpro 3.6") Then
-                UIControl.notify.BalloonTipText = phase1 & "<virusprotectpro 3.6.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<virusprotectpro 3.6.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("virusprotectpro 3.6")
             End If
             UIControl.ProgressBar1.Value = 85
             If util.ProcessRunning("sp2update00") Then
-                UIControl.notify.BalloonTipText = phase1 & "<sp2update00.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<sp2update00.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("sp2update00")
             End If
             UIControl.ProgressBar1.Value = 86
             If util.ProcessRunning("tsitra11") Then
-                UIControl.notify.BalloonTipText = phase1 & "<tsitra11.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<tsitra11.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("tsitra11")
             End If
             UIControl.ProgressBar1.Value = 87
             If util.ProcessRunning("private") Then
-                UIControl.notify.BalloonTipText = phase1 & "<private.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<private.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("private")
             End If
             UIControl.ProgressBar1.Value = 88
             If util.ProcessRunning("lnetinfo") Then
-                UIControl.notify.BalloonTipText = phase1 & "<lnetinfo.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<lnetinfo.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("lnetinfo")
             End If
             UIControl.ProgressBar1.Value = 89
             If util.ProcessRunning("lnwin") Then
-                UIControl.notify.BalloonTipText = phase1 & "<lnwin.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<lnwin.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("lnwin")
             End If
             UIControl.ProgressBar1.Value = 90
             If util.ProcessRunning("wfxqhv") Then
-                UIControl.notify.BalloonTipText = phase1 & "<wfxqhv.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<wfxqhv.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("wfxqhv")
             End If
             UIControl.ProgressBar1.Value = 91
             If util.ProcessRunning("winupdates") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winupdates.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winupdates.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winupdates")
             End If
             UIControl.ProgressBar1.Value = 92
             If util.ProcessRunning("tsadbot") Then
-                UIControl.notify.BalloonTipText = phase1 & "<tsadbot.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<tsadbot.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("tsadbot")
             End If
             UIControl.ProgressBar1.Value = 93
             If util.ProcessRunning("mrofinu572") Then
-                UIControl.notify.BalloonTipText = phase1 & "<mrofinu572.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<mrofinu572.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("mrofinu572")
             End If
             UIControl.ProgressBar1.Value = 94
             If util.ProcessRunning("winable") Then
-                UIControl.notify.BalloonTipText = phase1 & "<winable.exe>"
+                UIControl.notify.BalloonTipText = balloonPrefix & "<winable.exe>"
                 UIControl.notify.ShowBalloonTip(5)
                 util.EndProcess("winable")
             End If
