@@ -123,7 +123,7 @@ Public Class Form1
                     Dim objReader As StreamReader = New StreamReader(config)
                     Do While objReader.Peek <> -1
                         Dim RunEXE As String
-                        RunEXE = objReader.ReadLine().ToString()
+                        RunEXE = objReader.ReadLine()
                         If RunEXE = "RunEXE:True" Then
                             If boxStartup.Checked = True Then
                                 boxRun.Checked = True

@@ -50,7 +50,7 @@ Partial Public Class UIControl
                 Do While ObjReadConfig.Peek() > -1
                     ' Lines must match exactly as "Key:Value". Unknown lines are ignored, and
                     ' boxes keep their designer state unless a line changes them.
-                    Dim gotWhat As String = ObjReadConfig.ReadLine().ToString
+                    Dim gotWhat As String = ObjReadConfig.ReadLine()
                     If gotWhat = "ShowCCEnhancer:True" Then
                         frmSettings.boxCCEnhancer.Checked = True
                     ElseIf gotWhat = "Notifications:False" Then
@@ -134,9 +134,8 @@ Partial Public Class UIControl
         If My.Computer.FileSystem.FileExists(aPath & "\debug-errors.log") = True Then
             Try
                 Dim errLogSize As Double = util.GetSizeKB(aPath & "\debug-errors.log")
-                ' The string "100" is converted to a number, so the log is deleted once
-                ' util.GetSizeKB reports more than 100.
-                If errLogSize > "100" Then
+                ' The log is deleted once util.GetSizeKB reports more than 100.
+                If errLogSize > 100 Then
                     My.Computer.FileSystem.DeleteFile(aPath & "\debug-errors.log")
                 End If
             Catch ex As Exception
@@ -195,16 +194,16 @@ Partial Public Class UIControl
             ' Column 1 holds the entry type. Column 0 holds the name used as the registry value or
             ' task file name.
             Dim whatType As String = lvi.SubItems.Item(1).Text
-            Dim desc As String = lvi.SubItems.Item(0).Text
+            Dim itemName As String = lvi.SubItems.Item(0).Text
             If lvi.Selected() = True Then
 
                 If whatType.StartsWith("注册表运行") Then
                     ' With On Error Resume Next, a missing key or value, or no write access to
                     ' LocalMachine, does not stop the other hive from being tried.
                     On Error Resume Next
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(desc)
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(itemName)
                     On Error Resume Next
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(desc)
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(itemName)
                     lvi.Remove()
                     Me.Cursor = Cursors.Default
                     ' Returns after the first selected registry entry, so one registry entry is
@@ -212,9 +211,9 @@ Partial Public Class UIControl
                     Exit Sub
                 ElseIf whatType.StartsWith("注册表仅运行一次") Then
                     On Error Resume Next
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(desc)
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(itemName)
                     On Error Resume Next
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(desc)
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(itemName)
                     lvi.Remove()
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -222,8 +221,8 @@ Partial Public Class UIControl
                     On Error Resume Next
                     ' The same name is deleted from both task folders, and a file missing from
                     ' either is passed over.
-                    My.Computer.FileSystem.DeleteFile("C:\Windows\Tasks\" + desc)
-                    My.Computer.FileSystem.DeleteFile("C:\Windows\System32\Tasks\" + desc)
+                    My.Computer.FileSystem.DeleteFile("C:\Windows\Tasks\" + itemName)
+                    My.Computer.FileSystem.DeleteFile("C:\Windows\System32\Tasks\" + itemName)
                     lvi.Remove()
                 End If
 

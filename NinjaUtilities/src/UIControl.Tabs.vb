@@ -170,7 +170,7 @@ Partial Public Class UIControl
         itm = New System.Windows.Forms.ListViewItem(str)
         lb.Items.Add(itm)
         ' lbNumF must already hold a whole number, because the file count is added to it.
-        lbNumF.Text = CInt(lbNumF.Text) + CInt(util.FileCount(items, True))
+        lbNumF.Text = CInt(lbNumF.Text) + util.FileCount(items, True)
     End Sub
 
     ''' <summary>

@@ -45,15 +45,12 @@ Public Class frmAnalyze
                 txtAttribute.Text = "正常"
             End If
 
-            Dim LastAccessTime As DateTime = System.IO.File.GetLastAccessTime(path)
             ' The DateTime is turned into text in the current culture's format.
-            txtAccess.Text = LastAccessTime
+            txtAccess.Text = System.IO.File.GetLastAccessTime(path)
 
-            Dim CreationTime As DateTime = System.IO.File.GetCreationTime(path)
-            txtCreate.Text = CreationTime
+            txtCreate.Text = System.IO.File.GetCreationTime(path)
 
-            Dim LastWriteTime As DateTime = System.IO.File.GetLastWriteTime(path)
-            txtWritten.Text = LastWriteTime
+            txtWritten.Text = System.IO.File.GetLastWriteTime(path)
 
             Try
                 PictureBox3.Image = ReturnIcon(txtPath.Text, 0, False).ToBitmap
@@ -112,14 +109,11 @@ Public Class frmAnalyze
             txtAttribute.Text = "正常"
         End If
 
-        Dim LastAccessTime As DateTime = System.IO.File.GetLastAccessTime(path)
-        txtAccess.Text = LastAccessTime
+        txtAccess.Text = System.IO.File.GetLastAccessTime(path)
 
-        Dim CreationTime As DateTime = System.IO.File.GetCreationTime(path)
-        txtCreate.Text = CreationTime
+        txtCreate.Text = System.IO.File.GetCreationTime(path)
 
-        Dim LastWriteTime As DateTime = System.IO.File.GetLastWriteTime(path)
-        txtWritten.Text = LastWriteTime
+        txtWritten.Text = System.IO.File.GetLastWriteTime(path)
 
         Try
             PictureBox3.Image = ReturnIcon(txtPath.Text, 0, False).ToBitmap

@@ -45,8 +45,6 @@ Public Class frmDriveSelector
 
             Dim shfi As New SHFILEINFO
 
-            Dim nREt As IntPtr
-
             lbDrives.SmallImageList = ImageList1
 
             lbDrives.LargeImageList = ImageList1
@@ -56,7 +54,7 @@ Public Class frmDriveSelector
             shfi.szTypeName = New String(New Char, 80)
 
             ' The small-icon flag returns a 16x16 icon, matching ImageList1's image size.
-            nREt = SHGetFileInfo(drive, 0, shfi, System.Runtime.InteropServices.Marshal.SizeOf(shfi), SHGFI_ICON Or SHGFI_SMALLICON)
+            SHGetFileInfo(drive, 0, shfi, System.Runtime.InteropServices.Marshal.SizeOf(shfi), SHGFI_ICON Or SHGFI_SMALLICON)
 
             Dim ico As Icon = System.Drawing.Icon.FromHandle(shfi.hIcon)
 
@@ -72,10 +70,8 @@ Public Class frmDriveSelector
 
         Next drive
         For Each item As ListViewItem In lbDrives.Items
-            Dim temp As String
-            temp = item.SubItems(0).Text
             ' Drive roots come back as "C:\", so only that exact text is checked.
-            If temp = "C:\" Then
+            If item.SubItems(0).Text = "C:\" Then
                 item.Checked = True
             End If
         Next

@@ -467,26 +467,24 @@ Partial Public Class frmFolderCleaner
             ' and the sum is stored back as text. For example, "0" plus 12.5 gives "12.5".
             cumulative_file_size = cumulative_file_size + util.GetSizeKB(items)
 
-            Dim totalSizeMB As String
-            totalSizeMB = FormatNumber(cumulative_file_size, 2)
+            Dim totalSizeKB As String
+            totalSizeKB = FormatNumber(cumulative_file_size, 2)
 
             ' The formatted total is compared as a number. For example, 1536 KB formats as
             ' "1,536.00", which is over 1024, so it is shown as 1536 / 1024 = "1.50MB".
-            If totalSizeMB > 1024 Then
+            If totalSizeKB > 1024 Then
                 Dim newMb As String
                 newMb = cumulative_file_size / 1024
                 newMb = FormatNumber(newMb, 2)
                 txtSize.Text = newMb & "MB"
             Else
-                txtSize.Text = totalSizeMB & "KB"
+                txtSize.Text = totalSizeKB & "KB"
             End If
 
 
-            Dim fmtfile As String
-            fmtfile = FormatNumber(util.GetSizeKB(items), 2)
 
             str(0) = items
-            str(1) = fmtfile & "KB"
+            str(1) = FormatNumber(util.GetSizeKB(items), 2) & "KB"
             str(2) = types
             itm = New ListViewItem(str)
             lb.Items.Add(itm)
@@ -506,16 +504,12 @@ Partial Public Class frmFolderCleaner
 
             If frmSettings.lbIgnore.Items.Cast(Of String).Any(Function(ignored) items.Contains(ignored)) Then Exit Sub
 
-            Dim fmtfile As String = "N/A"
-
             str(0) = items
-            str(1) = fmtfile
+            str(1) = "N/A"
 
             ' The delete code in btnClear_Click tests for this exact text to choose folder
             ' deletion over file deletion.
-            Dim Type As String = "空的文件夹"
-
-            str(2) = Type
+            str(2) = "空的文件夹"
             itm = New ListViewItem(str)
             lb.Items.Add(itm)
 

@@ -373,16 +373,16 @@ Public Class frmStartupLog
 
             If (myStream IsNot Nothing) Then
                 ' Code to write the stream goes here.
-                Dim sry As New System.IO.StreamWriter(myStream)
+                Dim writer As New System.IO.StreamWriter(myStream)
                 'dim I is the index when the ctr increases it will jump toward the next position
                 For I As Integer = 0 To bbLog.Items.Count - 1
                     ' WriteLine(Object) writes each item's ToString. String lines come out
                     ' unchanged and FileInfo items come out as their path text.
-                    sry.WriteLine(bbLog.Items(I)) 'Write to the text file
+                    writer.WriteLine(bbLog.Items(I)) 'Write to the text file
                 Next
                 ' Closing the writer flushes its buffer. Without this the file could be left empty
                 ' or cut short.
-                sry.Close()
+                writer.Close()
             End If
             myStream.Close()
         End If
